@@ -1,0 +1,4 @@
+Partial Class frmMDIForm
+    Inherits System.Windows.Forms.Form
+
+End Class

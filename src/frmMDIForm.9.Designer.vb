@@ -1,0 +1,54 @@
+Partial Class frmMDIForm
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
+    Public WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAddFiles As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuReplaceFiles As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSepSave As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuSaveFiles As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSaveAs As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSepWork As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuSynchronizeMap As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSepOptions As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuRegisterECU As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSepPass As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuPort As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuLogin As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuPassword As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSepPrint As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuPrintSetup As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuPrint As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSepExit As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuLogger As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDownload As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuStopDownload As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAutoDownload As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuProtectData As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSepInit As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuSepSendC As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuSendConfig As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSessionData As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuConfig As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuQuickTPS As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSepAlarm As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuSystemAlarms As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDashSetup As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSepTelem As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuTelemetry As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTools As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuExtractMap As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuCompareMap As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSepEditCom As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuCompare As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSepCR As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuMapping As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuCopyRight As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuWriteCell As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSepTrim As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuGobalAdd As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuGlobalSubtract As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuGlobalReset As System.Windows.Forms.ToolStripMenuItem
+End Class
