@@ -20,8 +20,8 @@ Friend Class frmChlAnalog
 		For j = 0 To 63
 			' Matches enabled channels whose label starts with SortKey, ignoring case; an empty
 			' SortKey lists every enabled channel.
-			If (Display.Channel.Item(j).Enabled And (UCase(Microsoft.VisualBasic.Left(Display.Channel.Item(j).Label, Len(SortKey))) = SortKey Or SortKey = "")) Then
-				sChlLabel = RTrim(Display.Channel.Item(j).Label)
+			If (Display.Channel(j).Enabled And (UCase(Microsoft.VisualBasic.Left(Display.Channel(j).Label, Len(SortKey))) = SortKey Or SortKey = "")) Then
+				sChlLabel = RTrim(Display.Channel(j).Label)
 				lstChannels.Items.Insert(lCounter, sChlLabel)
 
 				' List positions skip filtered channels, so channel j must be mapped to its list

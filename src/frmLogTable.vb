@@ -346,4 +346,7 @@ ErrorHandler:
 NoImport: 
 		MsgBox("Error reading weather data file", MsgBoxStyle.Exclamation, "Weather")
 	End Sub
+
+	Sub DoChannelsEnabled()
+	End Sub
 End Class

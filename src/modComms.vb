@@ -196,10 +196,10 @@ Module modComms
 
             ' InputLen of 1 makes Input return a single character.
             MSComm1.InputLen = 1
-            a = Timer
+            a = DateAndTime.Timer
             Do
                 CharsInBuffer = MSComm1.InBufferCount
-                If Timer - a > FLASHTIME Then Exit Do
+                If DateAndTime.Timer - a > FLASHTIME Then Exit Do
             Loop Until CharsInBuffer > 0
             If CharsInBuffer > 0 Then
                 response = MSComm1.Input
@@ -690,7 +690,7 @@ ERRORTRAP:
         ' Seconds since midnight; for example, 13:05:10 gives 47110. This is passed to HexFormat
         ' with width 5, after the month and day.
         Temp01 = Hour(TimeOfDay) * 3600 + Minute(TimeOfDay) * 60 + Second(TimeOfDay)
-        CurrentTime = HexFormat(Month(Today), 1) & HexFormat(Day(Today), 2) & HexFormat(Temp01, 5) & ".DAT"
+        CurrentTime = HexFormat(Month(Today), 1) & HexFormat(DateAndTime.Day(Today), 2) & HexFormat(Temp01, 5) & ".DAT"
         CurrentDate = DateTime.Today
         Year = CurrentDate.ToString("yyyy")
         MonthYear = CurrentDate.ToString("MMMyyyy")
@@ -2026,10 +2026,10 @@ RESEND:
                 End If
             Else
 
-                Timer01 = Timer
+                Timer01 = DateAndTime.Timer
                 Do
                     CharsInBuffer = MSComm1.InBufferCount
-                    If Timer - Timer01 > 1 Then
+                    If DateAndTime.Timer - Timer01 > 1 Then
 
                         v = v + 1
                         If v > 2 Then Return (False)
@@ -2092,13 +2092,13 @@ RESEND:
                 End If
             Else
 
-                Timer01 = Timer
+                Timer01 = DateAndTime.Timer
                 Do
                     CharsInBuffer = MSComm1.InBufferCount
                     ' Each timeout of about 1 s resends. The third timeout returns False, so at
                     ' most three requests go out. A checksum mismatch returns False at once
                     ' without a retry.
-                    If Timer - Timer01 > 1 Then
+                    If DateAndTime.Timer - Timer01 > 1 Then
                         v = v + 1
                         If v > 2 Then Return (False)
                         GoTo RESEND
@@ -2158,10 +2158,10 @@ RESEND:
                 End If
             Else
 
-                Timer01 = Timer
+                Timer01 = DateAndTime.Timer
                 Do
                     CharsInBuffer = MSComm1.InBufferCount
-                    If Timer - Timer01 > 1 Then
+                    If DateAndTime.Timer - Timer01 > 1 Then
                         v = v + 1
                         If v > 2 Then Return (False)
                         GoTo RESEND
@@ -2280,10 +2280,10 @@ BadResponse:
             Temp01 = Temp02 Mod CONFIGBUFFER
             ByteStr = Chr(Temp01)   'check sum
             MSComm1.Output = ByteStr
-            Timer01 = Timer
+            Timer01 = DateAndTime.Timer
             Do
                 CharsInBuffer = MSComm1.InBufferCount
-                If Timer - Timer01 > 1 Then Exit Do
+                If DateAndTime.Timer - Timer01 > 1 Then Exit Do
             Loop Until CharsInBuffer > 0
             If CharsInBuffer > 0 Then
                 response = MSComm1.Input
@@ -2323,10 +2323,10 @@ BadResponse:
             MSComm1.InBufferCount() = 0
             MSComm1.InputLen() = DELAYTIME
             MSComm1.Output = ChrToSend
-            Timer01 = Timer
+            Timer01 = DateAndTime.Timer
             Do
                 CharsInBuffer = MSComm1.InBufferCount
-                If Timer - Timer01 > SYNCTIME Then Exit Do
+                If DateAndTime.Timer - Timer01 > SYNCTIME Then Exit Do
             Loop Until CharsInBuffer > 0
             If CharsInBuffer > 0 Then
                 response = MSComm1.Input

@@ -199,6 +199,8 @@ Module modEditor
         'position of constant in map
         Public ConstantChanged As Boolean
         'Data has changed
+        Public Equate As String
+        'Channel equate name (EQUATES.TXT)
     End Structure
 
     Public Structure MapRecord

@@ -110,6 +110,7 @@ Module modGlobals
 
     Public Const DEMOVERSION As Boolean = False
     Public Const BASICVERSION As Boolean = False
+    Public Const LCUVersion As Boolean = False
     Public Const AppPath As String = "Power to Win 9.0"
     Public Const AppAnalysis As String = AppPath & "\Analysis"
     Public Const AppSetup As String = AppPath & "\Setup"

@@ -1,0 +1,3 @@
+Friend Class FTDI
+    Inherits System.Windows.Forms.Form
+End Class

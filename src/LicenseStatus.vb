@@ -1,0 +1,3 @@
+Friend Class LicenseStatus
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Friend Class frmCustomUnits
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Friend Class frmLicense
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Friend Class frmLogin
+    Inherits System.Windows.Forms.Form
+End Class

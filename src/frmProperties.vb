@@ -1,0 +1,3 @@
+Friend Class frmProperties
+    Inherits System.Windows.Forms.Form
+End Class

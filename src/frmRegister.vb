@@ -1,0 +1,3 @@
+Friend Class frmRegister
+    Inherits System.Windows.Forms.Form
+End Class

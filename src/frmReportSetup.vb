@@ -1,0 +1,3 @@
+Friend Class frmReportSetup
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Friend Class frmSetup
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Friend Class frmStartup
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Friend Class frmSyncMaps
+    Inherits System.Windows.Forms.Form
+End Class

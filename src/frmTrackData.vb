@@ -1,0 +1,3 @@
+Friend Class frmTrackData
+    Inherits System.Windows.Forms.Form
+End Class

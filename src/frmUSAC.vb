@@ -1,0 +1,3 @@
+Friend Class frmUSAC
+    Inherits System.Windows.Forms.Form
+End Class

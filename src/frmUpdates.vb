@@ -1,0 +1,3 @@
+Friend Class frmUpdates
+    Inherits System.Windows.Forms.Form
+End Class
