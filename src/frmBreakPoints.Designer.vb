@@ -90,7 +90,7 @@ Partial Class frmBreakPoints
 		Me.DGBreak.RowHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
 		Me.DGBreak.RowHeadersWidth = 70
 		Me.DGBreak.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-		Me.DGBreak.RowTemplate.Height = 16
+		Me.DGBreak.RowTemplate.Height = 18
 		Me.DGBreak.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
 		Me.DGBreak.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
 		Me.DGBreak.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect

@@ -158,7 +158,7 @@ Partial Class frmMDIForm
         Me.DGFolder.RowHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
         Me.DGFolder.RowHeadersVisible = False
         Me.DGFolder.RowHeadersWidth = 20
-        Me.DGFolder.RowTemplate.Height = 16
+        Me.DGFolder.RowTemplate.Height = 18
         Me.DGFolder.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DGFolder.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.DGFolder.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
@@ -295,7 +295,7 @@ Partial Class frmMDIForm
         Me.DGMaps.RowHeadersDefaultCellStyle = DataGridViewCellStyle3
         Me.DGMaps.RowHeadersWidth = 70
         Me.DGMaps.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.DGMaps.RowTemplate.Height = 16
+        Me.DGMaps.RowTemplate.Height = 18
         Me.DGMaps.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DGMaps.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
         Me.DGMaps.Size = New System.Drawing.Size(124, 60)
