@@ -14,9 +14,12 @@ Friend Class frmRegister
         Phone = txtPhone.Text : eMail = txteMail.Text : Password = txtPassword.Text
         HostName = System.Net.Dns.GetHostName()
         IPAddress = ""
-        For Each a As System.Net.IPAddress In System.Net.Dns.GetHostAddresses(HostName)
-            If a.AddressFamily = System.Net.Sockets.AddressFamily.InterNetwork Then IPAddress = a.ToString()
-        Next
+        Try
+            For Each a As System.Net.IPAddress In System.Net.Dns.GetHostAddresses(HostName)
+                If a.AddressFamily = System.Net.Sockets.AddressFamily.InterNetwork Then IPAddress = a.ToString()
+            Next
+        Catch ex As System.Net.Sockets.SocketException
+        End Try
         OSPlatform = My.Computer.Info.OSPlatform
         OSFullName = My.Computer.Info.OSFullName
         OSVersion = My.Computer.Info.OSVersion
