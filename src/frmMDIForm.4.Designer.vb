@@ -247,6 +247,7 @@ Partial Class frmMDIForm
         Me.lblToolTip.Size = New System.Drawing.Size(41, 15)
         Me.lblToolTip.TabIndex = 17
         Me.lblToolTip.Text = "Label1"
+        Me.lblToolTip.UseCompatibleTextRendering = True
         Me.lblToolTip.Visible = False
         '
         'picMap

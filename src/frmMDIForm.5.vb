@@ -102,14 +102,15 @@ Partial Friend Class frmMDIForm
         Dim txt As String
         Dim v As Single
 
-        txt = Clipboard.GetText
-        ' The paste starts at the cell in SelectedCells(Count - 1) and wraps after the column of
-        ' SelectedCells(0), so the last entry is taken as the top-left corner and the first as the
-        ' bottom-right. At least one cell must be selected, or this index throws.
-        dEndRowIndex = DGMaps.SelectedCells(DGMaps.SelectedCells.Count - 1).RowIndex
-        dStartRowIndex = DGMaps.SelectedCells(0).RowIndex
-        dEndColumnIndex = DGMaps.SelectedCells(DGMaps.SelectedCells.Count - 1).ColumnIndex
-        dStartColumnIndex = DGMaps.SelectedCells(0).ColumnIndex
+        ' Rows end in CR LF as the grid copies them; a copy that ends rows in LF alone is read alike.
+        txt = Replace(Replace(Clipboard.GetText, vbCrLf, vbLf), vbLf, vbCrLf)
+        ' The paste starts at the top-left corner of the selection and wraps after its right
+        ' column. The first and last selected cells are its opposite corners, in either order.
+        ' At least one cell must be selected, or this index throws.
+        dEndRowIndex = Math.Min(DGMaps.SelectedCells(DGMaps.SelectedCells.Count - 1).RowIndex, DGMaps.SelectedCells(0).RowIndex)
+        dStartRowIndex = Math.Max(DGMaps.SelectedCells(DGMaps.SelectedCells.Count - 1).RowIndex, DGMaps.SelectedCells(0).RowIndex)
+        dEndColumnIndex = Math.Min(DGMaps.SelectedCells(DGMaps.SelectedCells.Count - 1).ColumnIndex, DGMaps.SelectedCells(0).ColumnIndex)
+        dStartColumnIndex = Math.Max(DGMaps.SelectedCells(DGMaps.SelectedCells.Count - 1).ColumnIndex, DGMaps.SelectedCells(0).ColumnIndex)
         NewColumn = dEndColumnIndex
         NewRow = dEndRowIndex
 

@@ -71,14 +71,14 @@ Partial Class frmMDIForm
         'IncrementToolStripMenuItem
         '
         Me.IncrementToolStripMenuItem.Name = "IncrementToolStripMenuItem"
-        Me.IncrementToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F5
+        Me.IncrementToolStripMenuItem.ShortcutKeyDisplayString = "F5"
         Me.IncrementToolStripMenuItem.Size = New System.Drawing.Size(249, 22)
         Me.IncrementToolStripMenuItem.Text = "Increment Value"
         '
         'DecrementToolStripMenuItem
         '
         Me.DecrementToolStripMenuItem.Name = "DecrementToolStripMenuItem"
-        Me.DecrementToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F4
+        Me.DecrementToolStripMenuItem.ShortcutKeyDisplayString = "F4"
         Me.DecrementToolStripMenuItem.Size = New System.Drawing.Size(249, 22)
         Me.DecrementToolStripMenuItem.Text = "Decrement Value"
         '
