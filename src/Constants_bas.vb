@@ -213,7 +213,7 @@ Ends:
 		NumericText = FunctionGroup(FGIndex).ConBlock(MCIndex).Constant(BitIndex).Name
 		NumericValue = CurrentConstant.Text
 		SelectedConstant = BitIndex
-		Call GetCursorPos(MP)
+		MP.X = Cursor.Position.X : MP.Y = Cursor.Position.Y
 		wXPos = MP.X
 		wYPos = MP.Y
 		

@@ -819,10 +819,10 @@ CVLongErr:
         ExtractName = FullName
         If FullName <> "" Then
             For iPos = Nln To 0 Step -1
-                If Mid(FullName, iPos, 1) = "\" Then ExtractName = Right(FullName, Nln - iPos) : Exit Function
+                If Mid(FullName, iPos, 1) = "\" Or Mid(FullName, iPos, 1) = "/" Then ExtractName = Right(FullName, Nln - iPos) : Exit Function
             Next iPos
         End If
-        ' With no backslash the loop reaches position 0, where Mid raises an error. The handler
+        ' With no backslash or slash the loop reaches position 0, where Mid raises an error. The handler
         ' then exits, so the whole input comes back unchanged. For example, "C:\Data\run1.dat"
         ' gives "run1.dat".
         Exit Function
@@ -833,7 +833,7 @@ ExtractName_Err:
 
 
     ''' <summary>
-    ''' Returns the text before the last backslash, without that backslash, or "" when there is
+    ''' Returns the text before the last backslash or slash, without it, or "" when there is
     ''' none. For example, "C:\Data\run1.dat" gives "C:\Data".
     ''' </summary>
     Public Function ExtractDirectory(ByRef FullName As String) As String
@@ -845,7 +845,7 @@ ExtractName_Err:
         ExtractDirectory = ""
         If FullName <> "" Then
             For iPos = Nln To 0 Step -1
-                If Mid(FullName, iPos, 1) = "\" Then ExtractDirectory = Left(FullName, iPos - 1) : Exit Function
+                If Mid(FullName, iPos, 1) = "\" Or Mid(FullName, iPos, 1) = "/" Then ExtractDirectory = Left(FullName, iPos - 1) : Exit Function
             Next iPos
         End If
         Exit Function
