@@ -219,7 +219,7 @@ ErrorHandler:
         Next i
     End Function
 
-    Public Sub ShowProperties()
+    Public Sub ShowProperties(Optional ByVal Grid As DataGridView = Nothing)
 
         On Error GoTo ErrorHandler
 
@@ -227,7 +227,7 @@ ErrorHandler:
         Dim x As Integer
         Dim MyFont As New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
 
-        With frmMDIForm.DGFolder
+        With If(Grid, frmMDIForm.DGFolder)
             .ColumnHeadersVisible = False
             .RowHeadersVisible = False
             .ReadOnly = True
