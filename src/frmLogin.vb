@@ -52,12 +52,19 @@ Friend Class frmLogin
 	Private Sub frmLogin_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		Dim I As Short
 
+		' A closed dialog is only hidden, so the next ShowDialog starts from a clean form.
+		Me.lblMessage.Text = ""
+		Me.txtPassword.Text = ""
+		Me.cboLogin.Items.Clear()
 		FileMode = (Mid(ReturnString, 1, Len(PASSWORDHEADER)) = PASSWORDHEADER)
+		Me.cboLogin.Visible = Not FileMode
+		Me._lblLogin_0.Visible = Not FileMode
 		If FileMode Then
 			Me.Text = "Enter Password - File (" & FileID & ")"
-			Me.cboLogin.Visible = False
-			Me._lblLogin_0.Visible = False
+			Me.ActiveControl = Me.txtPassword
 		Else
+			Me.Text = "User Login"
+			Me.ActiveControl = Me.cboLogin
 			For I = 0 To UBound(LoginName)
 				Me.cboLogin.Items.Add(LoginName(I))
 			Next I

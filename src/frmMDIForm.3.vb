@@ -23,6 +23,7 @@ Partial Friend Class frmMDIForm
         modComms.SelfActiveCursor = CBool(GetSetting("Power to Win 9.0\Editor", "Graph", "SelfActiveCursor", CStr(False)))
         mnuSelfActiveCursor.Checked = modComms.SelfActiveCursor
         modEditor.StatusBarOn = CBool(GetSetting("Power to Win 9.0\Editor", "Graph", "StatusBar", CStr(True)))
+        stbComms.Visible = modEditor.StatusBarOn
         modEditor.VerticalGrid = CBool(GetSetting("Power to Win 9.0\Editor", "Graph", "VerticalGrid", CStr(True)))
         modEditor.HorizontalGrid = CBool(GetSetting("Power to Win 9.0\Editor", "Graph", "HorizontalGrid", CStr(True)))
         modEditor.ShowAxisLabels = CBool(GetSetting("Power to Win 9.0\Editor", "Graph", "ShowAxisLabels", CStr(True)))

@@ -787,6 +787,7 @@ fgf:
         End Select
 
         LoadScaleUnits()
+        OpenSelectedTab()
 
     End Sub
 

@@ -129,6 +129,7 @@ Partial Friend Class frmMDIForm
         mnuAxisInBits.Checked = AxisinBits
         ' Axis units are reloaded so displayed scales follow the new mode.
         LoadScaleUnits()
+        OpenSelectedTab()
     End Sub
 
     Private Sub mnuGasoline_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuGasoline.Click, mnuMethanol.Click
@@ -144,6 +145,7 @@ Partial Friend Class frmMDIForm
                 mnuMethanol.Checked = True
         End Select
         LoadScaleUnits()
+        OpenSelectedTab()
     End Sub
 
     'Auto connect for bluetooth

@@ -12,7 +12,8 @@ Public Class LoginTests
 
     <Fact>
     Public Sub EachLevelNeedsItsOwnPasswordAndWrongOnesChangeNothing()
-        LoadLoginNames()
+        ' LoadLoginNames also writes to the main window, which another test class builds at the same time.
+        LoginName = {"Anyone", "Technician", "Supervisor"}
         ReturnString = ""
         SecurityLevel = Security.anyone
         Assert.False(Login(Security.supervisor, EFIPASSWORD))
