@@ -1,5 +1,5 @@
 Public Class StartTests
-    Private Shared Function DataFolder() As String
+    Friend Shared Function DataFolder() As String
         Dim dir = AppDomain.CurrentDomain.BaseDirectory
         Do Until Directory.Exists(Path.Combine(dir, "src", "Data"))
             dir = Path.GetDirectoryName(dir.TrimEnd(Path.DirectorySeparatorChar))
