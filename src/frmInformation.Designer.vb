@@ -85,7 +85,7 @@
         Me.DGInfo.RowHeadersDefaultCellStyle = DataGridViewCellStyle3
         Me.DGInfo.RowHeadersWidth = 100
         Me.DGInfo.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.DGInfo.RowTemplate.Height = 16
+        Me.DGInfo.RowTemplate.Height = 18
         Me.DGInfo.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DGInfo.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
         Me.DGInfo.Size = New System.Drawing.Size(860, 185)
