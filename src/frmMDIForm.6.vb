@@ -126,6 +126,7 @@ Partial Friend Class frmMDIForm
 
     Private Sub mnuHelpMessage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpMessage.Click
 
+        On Error Resume Next
         Call HtmlHelp(Me.Handle.ToInt32, HelpFileName, 2, 0)
 
     End Sub
@@ -933,6 +934,7 @@ bye:
 
         Dim site As String
 
+        On Error GoTo errHandler
         site = "https://remotedesktop.google.com/access/"
 
         ' The browser is opened only if the ping gets a reply.
@@ -942,6 +944,9 @@ bye:
         Else
             MsgBox("You are currently not connected to the Internet", MsgBoxStyle.Information, "Internet")
         End If
+        Exit Sub
+errHandler:
+        MsgBox("Error : " & Err.Number & " - " & Err.Description, MsgBoxStyle.Exclamation, "Remote Desktop")
 
     End Sub
     Private Sub mnuTeamviewer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

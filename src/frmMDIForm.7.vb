@@ -349,7 +349,11 @@ RestoreError:
 
     'Run calculator
     Private Sub mnuCalculator_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuCalculator.Click, ToolStripButton26.Click
+        On Error GoTo errHandler
         Process.Start("C:\Windows\system32\calc.exe")
+        Exit Sub
+errHandler:
+        MsgBox("Error : " & Err.Number & " - " & Err.Description, MsgBoxStyle.Exclamation, "Calculator")
     End Sub
 
     'Run test mode form

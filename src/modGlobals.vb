@@ -375,8 +375,12 @@ Module modGlobals
     ''' Hands the mailto link to whatever program the system has registered for it.
     ''' </summary>
     Public Sub SendMail()
+        On Error GoTo errHandler
         Dim targetMail As String = "mailto:support@vendor.example?Subject=Support"
         System.Diagnostics.Process.Start(targetMail)
+        Exit Sub
+errHandler:
+        MsgBox("Error : " & Err.Number & " - " & Err.Description, MsgBoxStyle.Exclamation, "E-mail Support")
     End Sub
 
     ''' <summary>
@@ -1195,12 +1199,15 @@ FormatTimeErr:
         '
         'CHECKS IF THE CLIENT MACHINE IS CONNECTED TO INTERNET
         '
+        On Error GoTo NotConnected    ' Ping throws when the host name cannot be resolved
         If My.Computer.Network.Ping("www.google.com") = True Then
             MsgBox("You are currently connected to the Internet", MsgBoxStyle.Information, "Internet")
         Else
             MsgBox("You are currently not connected to the Internet", MsgBoxStyle.Information, "Internet")
         End If
         Exit Function
+NotConnected:
+        MsgBox("You are currently not connected to the Internet", MsgBoxStyle.Information, "Internet")
     End Function
 
 
