@@ -519,18 +519,14 @@ Done:
     End Sub
 
     Private Sub mnuContents_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuContents.Click, ToolStripButton17.Click
-        ' Where the Windows help viewer (hhctrl.ocx) cannot be loaded, help does nothing.
-        On Error Resume Next
         HtmlHelp(Handle.ToInt32, HelpFileName, 1, 0)
     End Sub
 
     Private Sub mnuIndex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuIndex.Click
-        On Error Resume Next
         HtmlHelp(Handle.ToInt32, HelpFileName, 2, 0)
     End Sub
 
     Private Sub mnuSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSearch.Click
-        On Error Resume Next
         HtmlHelp(Handle.ToInt32, HelpFileName, 3, 0)
     End Sub
 

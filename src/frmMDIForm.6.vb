@@ -126,7 +126,6 @@ Partial Friend Class frmMDIForm
 
     Private Sub mnuHelpMessage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpMessage.Click
 
-        On Error Resume Next
         Call HtmlHelp(Me.Handle.ToInt32, HelpFileName, 2, 0)
 
     End Sub

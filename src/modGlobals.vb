@@ -182,7 +182,12 @@ Module modGlobals
     ''' Twenty entries, indexes 0 to 19. MAXPALETTESIZE holds the upper index, not the count.
     ''' </summary>
     Public ColorPalette(19) As Integer
-    Public Declare Function HtmlHelp Lib "hhctrl.ocx" Alias "HtmlHelpA" (ByVal hwndCaller As Integer, ByVal lpHelpFile As String, ByVal wCommand As Integer, ByVal dwData As Integer) As Integer
+    Private Declare Function HtmlHelpViewer Lib "hhctrl.ocx" Alias "HtmlHelpA" (ByVal hwndCaller As Integer, ByVal lpHelpFile As String, ByVal wCommand As Integer, ByVal dwData As Integer) As Integer
+    ''' <summary>Opens the help file in the Windows help viewer; where hhctrl.ocx cannot be loaded, help does nothing.</summary>
+    Public Function HtmlHelp(ByVal hwndCaller As Integer, ByVal lpHelpFile As String, ByVal wCommand As Integer, ByVal dwData As Integer) As Integer
+        On Error Resume Next
+        HtmlHelp = HtmlHelpViewer(hwndCaller, lpHelpFile, wCommand, dwData)
+    End Function
     Public Declare Function MoveToEx Lib "gdi32" (ByVal hdc As Integer, ByVal X As Integer, ByVal Y As Integer, ByRef lpPoint As POINTAPI) As Integer
     Public Declare Function LineTo Lib "gdi32" (ByVal hdc As Integer, ByVal X As Integer, ByVal Y As Integer) As Integer
     Public Declare Function FloodFill Lib "gdi32" (ByVal hdc As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal crColor As Integer) As Integer
