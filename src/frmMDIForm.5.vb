@@ -788,6 +788,7 @@ fgf:
         End Select
 
         LoadScaleUnits()
+        OpenSelectedTab()
 
     End Sub
 
