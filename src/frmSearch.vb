@@ -21,7 +21,7 @@ Public Class frmSearch
                         ' Maps with zero dimensions add no cells.
                         Case 0
                         Case 1
-                            For xx As Integer = 1 To modEditor.FunctionGroup(zz).MapBlock(yy).XDim - 1
+                            For xx As Integer = 1 To modEditor.FunctionGroup(zz).MapBlock(yy).XDim
                                 Dim cv As Single
                                 Dim text, ft As String
 
@@ -32,8 +32,8 @@ Public Class frmSearch
                                 DoSearch(cv, text, ft)
                             Next
                         Case 2
-                            For xx As Integer = 0 To modEditor.FunctionGroup(zz).MapBlock(yy).XDim
-                                For yx As Integer = 0 To modEditor.FunctionGroup(zz).MapBlock(yy).YDim
+                            For xx As Integer = 1 To modEditor.FunctionGroup(zz).MapBlock(yy).XDim
+                                For yx As Integer = 1 To modEditor.FunctionGroup(zz).MapBlock(yy).YDim
                                     Dim cv As Single
                                     Dim text, ft As String
                                     cv = modEditor.CalibrateData(CShort(zz), CShort(yy), CShort(xx), CShort(yx))
@@ -70,7 +70,7 @@ Public Class frmSearch
         If rbExact.Checked Then
             ' The test uses the value after FormatDecimal, so the typed number has to match that
             ' result, not the raw calibrated value.
-            If cv = Val(txtExact.Text) Then
+            If cv = CSng(Val(txtExact.Text)) Then
                 mItem = lvwSearch.Items.Add(cv)
                 mItem.SubItems.Add(ft)
                 mItem.SubItems.Add(txt)

@@ -1,0 +1,84 @@
+Public Class EditorTests
+    ' Loads the shipped sample map and CONTROL.DEF through the program's own start path.
+    Private Shared Sub LoadSample()
+        SetupDirectory = Path.Combine(StartTests.DataFolder(), "Setup")
+        MapDirectory = Path.Combine(StartTests.DataFolder(), "Maps")
+        ReadChannelNames()
+        EnableChannels()
+        IdentifyChannels()
+        OpenSetupFile()
+        FileID = 0
+        SystemUnits = 1
+        FuelDisplayMode = 0
+        Assert.True(LoadDataFile(MapDirectory & "\sample.tab"))
+    End Sub
+
+    <Fact>
+    Public Sub MapOffsetsFollowTheControlFileLayout()
+        LoadSample()
+        ' Injection Map: 16 X + 12 Y breakpoints + 16 x 12 cells from 128; then the 1-D curves
+        ' (8 X + 8 data each), then the group's constants at 2 bytes each.
+        Assert.Equal(220, CInt(FunctionGroup(0).MapBlock(0).BlockSize))
+        Assert.Equal(348, CInt(FunctionGroup(0).MapBlock(1).FileOffset))
+        Assert.Equal(16, CInt(FunctionGroup(0).MapBlock(1).BlockSize))
+        Assert.Equal(396, CInt(FunctionGroup(0).ConBlock(0).Constant(0).FileOffset))
+        Assert.Equal(422, CInt(FunctionGroup(0).ConBlock(1).Constant(1).FileOffset))
+        Assert.Equal(424, CInt(FunctionGroup(1).MapBlock(0).FileOffset))
+        Assert.Equal(ConstantTypes.UBit, CType(FunctionGroup(0).ConBlock(1).Constant(0).Type, ConstantTypes))
+        Assert.Equal(ConstantTypes.FixedOption, CType(FunctionGroup(1).ConBlock(0).Constant(4).Type, ConstantTypes))
+    End Sub
+
+    <Fact>
+    Public Sub CellsCalibrateAndDecalibrateInTheMapUnits()
+        LoadSample()
+        ' Cell (3,2) of the Injection Map sits after 16 X and 12 Y bytes, one row of 16 in.
+        DecalibrateData(0, 0, 3, 2, 7.5)
+        Assert.Equal(75, CInt(mFile(0).FileData(128 + 16 + 12 + 16 + 2)))
+        Assert.Equal(7.5F, CalibrateData(0, 0, 3, 2), 3)
+        DecalibrateData(0, 0, 3, 2, 99)
+        Assert.Equal(255, CInt(mFile(0).FileData(174)))
+        DecalibrateData(0, 0, 3, 2, -4)
+        Assert.Equal(0, CInt(mFile(0).FileData(174)))
+        ' Temperature axes follow the system units: metric reads deg C, imperial deg F.
+        Dim celsius As Single = CalibrateXAxis(0, 1, 1)
+        SystemUnits = 0
+        LoadScaleUnits()
+        Assert.Equal(celsius * 1.8F + 32, CalibrateXAxis(0, 1, 1), 1)
+        Assert.Equal("deg F", RTrim(ScaleIDBlocks(6).Units))
+        ' Fuel display units apply to the Injection Map only, and convert back exactly.
+        FuelDisplayMode = 1
+        NumberInjectors = 8
+        Dim shown As Single = UnitConversion(5, 0, 0, 3)
+        Assert.NotEqual(5.0F, shown)
+        Assert.Equal(5.0F, UnitDeConversion(shown, 0, 0, 3), 3)
+        Assert.Equal(5.0F, UnitConversion(5, 1, 0, 3))
+        FuelDisplayMode = 0
+    End Sub
+
+    <Fact>
+    Public Sub GridKeysAndInterpolationWriteTheMap()
+        LoadSample()
+        FGIndex = 0 : MBIndex = 0
+        Load3DMap()
+        Dim g = talneNor.My.MyProject.Forms.frmMDIForm.DGMaps
+        ' F5 with Ctrl adds ten counts (1.0 mS) to the cell under the grid cursor.
+        Dim before As Single = CalibrateData(0, 0, 2, 1)
+        ProcessDataGridKeys(1, 0, Windows.Forms.Keys.F5, True)
+        Assert.Equal(before + 1.0F, CalibrateData(0, 0, 2, 1), 3)
+        ' Row 0 from column 0 (3.0) to column 4, set to 7.0: the cells between become 4, 5, 6.
+        g.Item(4, 0).Value = "7.000"
+        g.ClearSelection()
+        g.Item(0, 0).Selected = True
+        g.Item(4, 0).Selected = True
+        InterpolateHorizontalGrid()
+        Assert.Equal(40, CInt(mFile(0).FileData(156 + 1)))
+        Assert.Equal(60, CInt(mFile(0).FileData(156 + 3)))
+        ' Column 0 from row 0 (3.0) down to row 3, set to 6.0: rows 1 and 2 become 4 and 5.
+        g.Item(0, 3).Value = "6.000"
+        g.Item(0, 0).Selected = True
+        g.Item(0, 3).Selected = True
+        InterpolateVerticalGrid()
+        Assert.Equal(40, CInt(mFile(0).FileData(156 + 16)))
+        Assert.Equal(50, CInt(mFile(0).FileData(156 + 32)))
+    End Sub
+End Class
