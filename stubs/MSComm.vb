@@ -3,8 +3,9 @@
 ' Port mapping: port N (CommPort) opens the device named by the environment variable COM<N>
 ' (e.g. COM1=/home/u/run/ttyCOM1, as ./start sets it), else /dev/ttyS<N-1>. A port that cannot be
 ' opened raises error 8002 (invalid port number). Mono's SerialPort cannot open a pseudo-terminal,
-' so the device is read and written as a file, with a reader thread filling the input buffer; the
-' Settings ("baud,parity,bits,stop") go to the tty with stty. Characters map to bytes by VB's Chr/Asc.
+' so the device is read and written as a file, with a reader thread filling the input buffer. Settings
+' are kept, not applied: a pty needs none (set a real line's speed with stty). Characters map to bytes
+' by VB's Chr/Asc.
 Namespace Global.MSCommLib
     Public Class MSComm
         ''' <summary>Each device stays open for the life of the process, so that a reader blocked on a
@@ -29,7 +30,7 @@ Namespace Global.MSCommLib
                 SyncLock Lines
                     If Not Lines.TryGetValue(device, Link) OrElse Link.Closed Then
                         Try
-                            Link = New Line(device, Settings)
+                            Link = New Line(device)
                         Catch ex As Exception
                             Err.Raise(8002, , "Invalid port number")
                         End Try
@@ -76,13 +77,7 @@ Namespace Global.MSCommLib
             Private ReadOnly Sender As IO.FileStream
             Public Closed As Boolean
 
-            Public Sub New(device As String, settings As String)
-                Dim s = Split(settings, ",")
-                Try
-                    Process.Start("stty", "-F " & device & " raw -echo " & s(0) & " cs" & s(2) & If(s(3) = "2", " cstopb", " -cstopb") &
-                                  If(s(1) = "N", " -parenb", " parenb" & If(s(1) = "O", " parodd", " -parodd"))).WaitForExit()
-                Catch ex As Exception
-                End Try
+            Public Sub New(device As String)
                 Dim reader = New IO.FileStream(device, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite, 1)
                 Sender = New IO.FileStream(device, IO.FileMode.Open, IO.FileAccess.Write, IO.FileShare.ReadWrite, 1)
                 Dim t As New Threading.Thread(Sub() Receive(reader))

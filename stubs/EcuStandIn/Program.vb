@@ -7,7 +7,6 @@ Module Program
     Sub Main(args As String())
         Dim ecu As New Ecu()
         ecu.Seed(args(1), args(2), If(args.Length > 3, CInt(args(3)), 15), If(args.Length > 4, CInt(args(4)), 1001))
-        Process.Start("stty", "-F " & args(0) & " raw -echo").WaitForExit()
         ecu.Serve(New IO.FileStream(args(0), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite, 1),
                   New IO.FileStream(args(0), IO.FileMode.Open, IO.FileAccess.Write, IO.FileShare.ReadWrite, 1), "$"c)
     End Sub

@@ -1,0 +1,115 @@
+' The program keeps its state in modules and makes forms on the calling thread: tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The framing and checksum rules of the ECU link, through modComms' own routines and the program's
+''' MSComm on one end of a socat pty pair. The other end is served by the ECU stand-in's core
+''' (stubs/EcuStandIn/Ecu.vb), or by a test's own Reply where it plays a faulty ECU.
+''' </summary>
+Public Class CommsTests
+    Private Shared ReadOnly Device As New Ecu()
+    Private Shared Reply As Func(Of Char, IO.Stream, Byte())
+    Private Shared Started As Boolean
+
+    Public Sub New()
+        Reply = Nothing
+        ClientConnected = False
+        If Started Then Return
+        Started = True
+        Dim pair = IO.Path.Combine(IO.Path.GetTempPath(), "talneNor-comms-" & Process.GetCurrentProcess().Id)
+        ' socat ends itself after 20 s without traffic, once the tests are done.
+        Process.Start("socat", "-T 20 pty,link=" & pair & "-ecu,raw,echo=0 pty,link=" & pair & "-com,raw,echo=0")
+        Do Until IO.File.Exists(pair & "-ecu") And IO.File.Exists(pair & "-com")
+            Threading.Thread.Sleep(50)
+        Loop
+        Dim link = New IO.FileStream(pair & "-ecu", IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite, 1)
+        Dim replies = New IO.FileStream(pair & "-ecu", IO.FileMode.Open, IO.FileAccess.Write, IO.FileShare.ReadWrite, 1)
+        Dim t As New Threading.Thread(
+            Sub()
+                Do
+                    Dim c = ChrW(link.ReadByte())
+                    Dim r = If(Reply Is Nothing, Device.Answer(c, "$"c, link), Reply(c, link))
+                    replies.Write(r, 0, r.Length)
+                    replies.Flush()
+                Loop
+            End Sub)
+        t.IsBackground = True
+        t.Start()
+        Environment.SetEnvironmentVariable("COM9", pair & "-com")
+        MSComm1 = New MSCommLib.MSComm
+        MSComm1.CommPort = 9
+        MSComm1.Settings = "115200,N,8,2"
+        MSComm1.PortOpen = True
+    End Sub
+
+    Private Shared Function Bytes(s As String) As Byte()
+        Return s.Select(Function(ch) CByte(Asc(ch))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub WritesAreFramedWithCountAddressControlDataAndChecksum()
+        ECUData.Errors = ""
+        DataBytes(0) = &H34 : DataBytes(1) = &H12
+        K0R_BlockWriteData(2, TOTALFUELUSED, 15)
+        Assert.Equal(&H1234, Device.Word(Ecu.RAM, TOTALFUELUSED))
+        Assert.Equal("", ECUData.Errors)
+
+        Dim sent As New List(Of Byte)
+        Reply = Function(c, link)
+                    sent.Add(AscW(c))
+                    Dim n = link.ReadByte()
+                    sent.Add(n)
+                    For i = 1 To n : sent.Add(link.ReadByte()) : Next
+                    Return Bytes(ErrorChr)
+                End Function
+        ClearFuelUsed()
+        Assert.Equal(New Byte() {&H3A, 7, &HF8, &HF5, 15, 0, 0, 0, 3}, sent.ToArray())
+        Assert.Equal("FAILED", ECUData.Errors)
+
+        Reply = Function(c, link) New Byte() {}
+        Assert.False(SendControlChr(SYNCHRONIZE))
+        Assert.Equal("NO REPLY", ECUData.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub MapIsWrittenInFramesAndReadBackInCheckedBlocks()
+        Dim map(ECUMAPSIZE - 1) As Byte
+        Call New Random(4).NextBytes(map)
+        Dim file = IO.Path.GetTempFileName()
+        IO.File.WriteAllBytes(file, map)
+        PageWriteEEprom(file)
+        Assert.Equal(map, Device.Space(Ecu.MAPSTORE))
+
+        DataBytes(0) = 0 : DataBytes(1) = 4 : DataBytes(2) = 255 : DataBytes(3) = 3 : DataBytes(4) = 0 : DataBytes(5) = FLASHBLOCK_5
+        Assert.True(BlockReadData())
+        Assert.Equal(map.Skip(1024).Take(1024).ToArray(), Bytes(PageData))
+
+        Reply = Function(c, link)
+                    If c = StartChr Then
+                        For i = 0 To link.ReadByte() - 1 : link.ReadByte() : Next
+                        Return Bytes(RespondChr)
+                    End If
+                    Dim frame = Device.Answer(c, "$"c, link)
+                    frame(frame.Length - 1) += CByte(1)
+                    Return frame
+                End Function
+        ECUData.Errors = ""
+        Assert.False(BlockReadData())
+        Assert.Equal("CRC ERROR", ECUData.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub LivePageIsTheSelectedPageOfTheECURam()
+        Device.SetWord(Ecu.RAM, ECUSERIAL, 4321)
+        DataBytes(0) = PageThree
+        K0R_BlockWriteData(1, TXDCONTROLADDRESS, 15)
+        ActivePage = 2
+        Assert.True(RequestDataPage())
+        Assert.Equal(64, CInt(PageLength))
+        Assert.Equal(4321, Asc(Mid(ChannelData(2), 33, 1)) + 256 * Asc(Mid(ChannelData(2), 34, 1)))
+
+        Device.SetWord(Ecu.RAM, ECUSERIAL, 1234)
+        Assert.True(RequestDataPage())
+        Assert.Equal(1234, Asc(Mid(ChannelData(2), 33, 1)) + 256 * Asc(Mid(ChannelData(2), 34, 1)))
+    End Sub
+End Class
