@@ -1,6 +1,3 @@
-' The program keeps its state in modules and makes forms on the calling thread: tests run one at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' The framing and checksum rules of the ECU link, through modComms' own routines and the program's
 ''' MSComm on one end of a socat pty pair. The other end is served by the ECU stand-in's core
