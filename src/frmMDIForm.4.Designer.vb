@@ -158,7 +158,7 @@ Partial Class frmMDIForm
         Me.DGFolder.RowHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
         Me.DGFolder.RowHeadersVisible = False
         Me.DGFolder.RowHeadersWidth = 20
-        Me.DGFolder.RowTemplate.Height = 16
+        Me.DGFolder.RowTemplate.Height = 18
         Me.DGFolder.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DGFolder.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.DGFolder.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect

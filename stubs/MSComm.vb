@@ -46,7 +46,7 @@ Namespace Global.MSCommLib
                 Return Math.Min(Open.Count, Short.MaxValue)
             End Get
             Set(value As Short)
-                Open.Clear()
+                Link?.Clear()
             End Set
         End Property
 
