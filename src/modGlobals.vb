@@ -182,7 +182,12 @@ Module modGlobals
     ''' Twenty entries, indexes 0 to 19. MAXPALETTESIZE holds the upper index, not the count.
     ''' </summary>
     Public ColorPalette(19) As Integer
-    Public Declare Function HtmlHelp Lib "hhctrl.ocx" Alias "HtmlHelpA" (ByVal hwndCaller As Integer, ByVal lpHelpFile As String, ByVal wCommand As Integer, ByVal dwData As Integer) As Integer
+    Private Declare Function HtmlHelpViewer Lib "hhctrl.ocx" Alias "HtmlHelpA" (ByVal hwndCaller As Integer, ByVal lpHelpFile As String, ByVal wCommand As Integer, ByVal dwData As Integer) As Integer
+    ''' <summary>Opens the help file in the Windows help viewer; where hhctrl.ocx cannot be loaded, help does nothing.</summary>
+    Public Function HtmlHelp(ByVal hwndCaller As Integer, ByVal lpHelpFile As String, ByVal wCommand As Integer, ByVal dwData As Integer) As Integer
+        On Error Resume Next
+        HtmlHelp = HtmlHelpViewer(hwndCaller, lpHelpFile, wCommand, dwData)
+    End Function
     Public Declare Function MoveToEx Lib "gdi32" (ByVal hdc As Integer, ByVal X As Integer, ByVal Y As Integer, ByRef lpPoint As POINTAPI) As Integer
     Public Declare Function LineTo Lib "gdi32" (ByVal hdc As Integer, ByVal X As Integer, ByVal Y As Integer) As Integer
     Public Declare Function FloodFill Lib "gdi32" (ByVal hdc As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal crColor As Integer) As Integer
@@ -375,8 +380,12 @@ Module modGlobals
     ''' Hands the mailto link to whatever program the system has registered for it.
     ''' </summary>
     Public Sub SendMail()
+        On Error GoTo errHandler
         Dim targetMail As String = "mailto:support@vendor.example?Subject=Support"
         System.Diagnostics.Process.Start(targetMail)
+        Exit Sub
+errHandler:
+        MsgBox("Error : " & Err.Number & " - " & Err.Description, MsgBoxStyle.Exclamation, "E-mail Support")
     End Sub
 
     ''' <summary>
@@ -1195,12 +1204,15 @@ FormatTimeErr:
         '
         'CHECKS IF THE CLIENT MACHINE IS CONNECTED TO INTERNET
         '
+        On Error GoTo NotConnected    ' Ping throws when the host name cannot be resolved
         If My.Computer.Network.Ping("www.google.com") = True Then
             MsgBox("You are currently connected to the Internet", MsgBoxStyle.Information, "Internet")
         Else
             MsgBox("You are currently not connected to the Internet", MsgBoxStyle.Information, "Internet")
         End If
         Exit Function
+NotConnected:
+        MsgBox("You are currently not connected to the Internet", MsgBoxStyle.Information, "Internet")
     End Function
 
 
