@@ -171,7 +171,7 @@ ErrorHandler:
 	End Sub
 	
 	
-	Private Sub txtEnableRPM_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub txtEnableRPM_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtEnableRPM.Leave
 		
 		' Non-numeric text reads as 0 and is raised to the minimum.
 		If Val(txtEnableRPM.Text) < 250 Then txtEnableRPM.Text = CStr(250)
@@ -181,7 +181,7 @@ ErrorHandler:
 		
 	End Sub
 	
-	Private Sub txtEnableSpeed_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub txtEnableSpeed_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtEnableSpeed.Leave
 		
 		If Val(txtEnableSpeed.Text) < 10 Then txtEnableSpeed.Text = CStr(10)
 		If Val(txtEnableSpeed.Text) > 300 Then txtEnableSpeed.Text = CStr(300)
@@ -191,7 +191,7 @@ ErrorHandler:
 	End Sub
 	
 	
-	Private Sub txtStopRPM_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub txtStopRPM_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtStopRPM.Leave
 		
 		If Val(txtStopRPM.Text) < 0 Then txtStopRPM.Text = CStr(0)
 		If Val(txtStopRPM.Text) > 19000 Then txtStopRPM.Text = CStr(19000)
@@ -200,7 +200,7 @@ ErrorHandler:
 		
 	End Sub
 	
-	Private Sub txtStopSpeed_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub txtStopSpeed_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtStopSpeed.Leave
 		
 		If Val(txtStopSpeed.Text) < 10 Then txtStopSpeed.Text = CStr(10)
 		If Val(txtStopSpeed.Text) > 300 Then txtStopSpeed.Text = CStr(300)
@@ -210,29 +210,29 @@ ErrorHandler:
 	End Sub
 	
 	
-	Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
 		HtmlHelp(Me.Handle.ToInt32, HelpFileName, 15, 5300)
 	End Sub
 	
 	
-	Private Sub DGMaps_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+	Private Sub DGMaps_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGMaps.CellClick
 		If e.RowIndex < 0 Then Exit Sub
 		SelectedChannel = CShort(DGMaps.Item(1, e.RowIndex).Tag)
 	End Sub
 	
-	Private Sub DGMaps_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+	Private Sub DGMaps_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGMaps.CellDoubleClick
 		EditSampleRates()
 	End Sub
 	
-	Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
 		EditSampleRates()
 	End Sub
 	
-	Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
         DGMaps.ClearSelection()
 	End Sub
 	
-	Private Sub txtLength_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub txtLength_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtLength.Leave
 		
 		If Val(txtLength.Text) > 0 Then
 			txtLength.Text = FormatDecimal((Val(txtLength.Text)))
@@ -243,7 +243,7 @@ ErrorHandler:
 		
 	End Sub
 	
-	Private Sub txtMask_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub txtMask_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtMask.Leave
 		
 		If Val(txtMask.Text) > 0 Then
 			txtMask.Text = FormatDecimal((Val(txtMask.Text)))
@@ -253,7 +253,7 @@ ErrorHandler:
 		
 	End Sub
 	
-	Private Sub txtName_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub txtName_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtName.Leave
 		Dim i As Integer
 		Dim sTemp As String
 		
@@ -277,11 +277,11 @@ ErrorHandler:
 		End If
 	End Sub
 	
-	Private Sub txtTemp_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub txtTemp_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTemp.TextChanged
 		CalcDensity()
 	End Sub
 	
-	Private Sub tabLogger_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub tabLogger_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tabLogger.SelectedIndexChanged
 		' The import button depends on the weather page staying at tab index 3.
 		If tabLogger.SelectedIndex = 3 Then
 			cmdImport.Visible = True
@@ -290,7 +290,7 @@ ErrorHandler:
 		End If
 	End Sub
 	
-	Private Sub cmdImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub cmdImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImport.Click
 		Dim sFile As String
 		Dim r As CWPweatherRecord
 		Dim fn As Short
@@ -347,6 +347,160 @@ NoImport:
 		MsgBox("Error reading weather data file", MsgBoxStyle.Exclamation, "Weather")
 	End Sub
 
+	''' <summary>
+	''' Counts the channels with a real rate (code below 10) into StandardChannels and shows the
+	''' count, the samples per second and the bytes per second (rate × data length) in the status
+	''' strip.
+	''' </summary>
 	Sub DoChannelsEnabled()
+		Dim m As Integer
+		Dim Samples, Bytes As Single
+
+		StandardChannels = 0
+		For m = 0 To 1022
+			If SampleRate(m).SampleRate < 10 Then
+				StandardChannels = StandardChannels + 1
+				Samples = Samples + ConvertRate(SampleRate(m).SampleRate)
+				Bytes = Bytes + ConvertRate(SampleRate(m).SampleRate) * Display.Channel(m).DataLength
+			End If
+		Next m
+		StatusLabel1.Text = "Channels: " & Format(StandardChannels, "00")
+		StatusLabel2.Text = "Logging: " & Format(Samples, "0") & " Hz"
+		StatusLabel3.Text = "Bandwidth: " & Format(Bytes, "0") & " B/s"
+	End Sub
+
+	Private Sub frmLogTable_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Load
+		Dim m As Integer
+
+		' The form's rates are indexed by channel number; the setup holds them as a list.
+		For m = 0 To 1023
+			SampleRate(m).SampleRate = 255
+		Next m
+		For m = 0 To SetupData.StandardChannels - 1
+			SampleRate(SetupData.SampleRate(m).ChannelID) = SetupData.SampleRate(m)
+		Next m
+		LoadChannelData()
+
+		txtEnableRPM.Text = FormatDecimal(SetupData.EnableRPM)
+		txtEnableSpeed.Text = FormatDecimal(SetupData.EnableSpeed)
+		txtStopRPM.Text = FormatDecimal(SetupData.DisableRPM)
+		txtStopSpeed.Text = FormatDecimal(SetupData.DisableSpeed)
+		Select Case SetupData.StartSwitch
+			Case 1 : optSwitch2.Checked = True
+			Case 2 : optSwitch3.Checked = True
+			Case 3 : optSwitch4.Checked = True
+			Case 4 : optSwitch5.Checked = True
+			Case Else : optSwitch1.Checked = True
+		End Select
+		chkCyclic.Checked = (SetupData.LoggerFlag And 1) <> 0
+		chkAuto.Checked = (SetupData.LoggerFlag And 2) <> 0
+
+		SavedTrack = RTrim(SetupData.TrackName)
+		txtName.Text = SavedTrack
+		txtLength.Text = FormatDecimal(CDbl(SetupData.TrackLength) / 100)
+		txtMask.Text = FormatDecimal(SetupData.BeaconMask)
+		txtDriver.Text = RTrim(SetupData.Driver)
+		txtCar.Text = RTrim(SetupData.CarName)
+		txtComment0.Text = RTrim(SetupData.Comment1)
+		txtComment1.Text = RTrim(SetupData.Comment2)
+		cboSession.Text = CStr(SetupData.nSession)
+		cboNumber.Text = CStr(SetupData.nOuting)
+
+		txtConditions.Text = RTrim(SetupData.Weather.Conditions)
+		txtWind.Text = RTrim(SetupData.Weather.Wind)
+		txtHumidity.Text = CStr(SetupData.Weather.Humidity / 100.0)
+		txtBarometer.Text = CStr(SetupData.Weather.Barometer / 100.0)
+		txtTemp.Text = CStr(SetupData.Weather.Temperature / 100.0)
+
+		txtChassis.Text = RTrim(SetupData.Vehicle.VType)
+		txtWeight.Text = CStr(SetupData.Vehicle.Weight)
+		txtTrack.Text = CStr(SetupData.Vehicle.Track)
+		txtWheelbase.Text = CStr(SetupData.Vehicle.Wheelbase)
+		txtTires.Text = RTrim(SetupData.Vehicle.Tires)
+		txtTireSet.Text = CStr(SetupData.Vehicle.TireSet)
+		txtFront.Text = CStr(SetupData.Vehicle.FrontDiameter)
+		txtRear.Text = CStr(SetupData.Vehicle.RearDiameter)
+		txtLF.Text = CStr(SetupData.Vehicle.LFRideHeight)
+		txtRF.Text = CStr(SetupData.Vehicle.RFRideHeight)
+		txtLR.Text = CStr(SetupData.Vehicle.LRRideHeight)
+		txtRR.Text = CStr(SetupData.Vehicle.RRRideHeight)
+	End Sub
+
+	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+		Dim m As Integer
+		Dim n As Short
+
+		' Channels with a rate go into the setup list in channel order; the entry after the last
+		' is left for PartitionMemory's end marker.
+		n = 0
+		For m = 0 To 1022
+			If SampleRate(m).SampleRate < 10 And n < MAXLOGGINGCHANNELS Then
+				SetupData.SampleRate(n) = SampleRate(m)
+				SetupData.SampleRate(n).ChannelID = m
+				SetupData.SampleRate(n).DataLength = Display.Channel(m).DataLength
+				n = n + 1
+			End If
+		Next m
+		SetupData.StandardChannels = n
+		For m = n To MAXLOGGINGCHANNELS
+			SetupData.SampleRate(m) = New logChannelRecord
+		Next m
+
+		SetupData.EnableRPM = Val(txtEnableRPM.Text)
+		SetupData.EnableSpeed = Val(txtEnableSpeed.Text)
+		SetupData.DisableRPM = Val(txtStopRPM.Text)
+		SetupData.DisableSpeed = Val(txtStopSpeed.Text)
+		If optSwitch2.Checked Then SetupData.StartSwitch = 1
+		If optSwitch3.Checked Then SetupData.StartSwitch = 2
+		If optSwitch4.Checked Then SetupData.StartSwitch = 3
+		If optSwitch5.Checked Then SetupData.StartSwitch = 4
+		If optSwitch1.Checked Then SetupData.StartSwitch = 0
+		SetupData.LoggerFlag = (SetupData.LoggerFlag And Not 3) Or IIf(chkCyclic.Checked, 1, 0) Or IIf(chkAuto.Checked, 2, 0)
+
+		SetupData.TrackName = txtName.Text
+		SetupData.TrackLength = Val(txtLength.Text) * 100
+		SetupData.BeaconMask = Val(txtMask.Text)
+		SetupData.Driver = txtDriver.Text
+		SetupData.CarName = txtCar.Text
+		SetupData.Comment1 = txtComment0.Text
+		SetupData.Comment2 = txtComment1.Text
+		SetupData.nSession = Val(cboSession.Text)
+		SetupData.nOuting = Val(cboNumber.Text)
+
+		SetupData.Weather.Conditions = txtConditions.Text
+		SetupData.Weather.Wind = txtWind.Text
+		SetupData.Weather.Temperature = Val(txtTemp.Text) * 100.0
+		SetupData.Weather.Humidity = Val(txtHumidity.Text) * 100.0
+		SetupData.Weather.Barometer = Val(txtBarometer.Text) * 100.0
+		SetupData.Weather.VaporPressure = Val(txtPv.Text) * 100.0
+		SetupData.Weather.DryAir = Val(txtPd.Text) * 100.0
+		SetupData.Weather.DewPoint = Val(txtDew.Text) * 100.0
+		SetupData.Weather.WaterGrains = Val(txtWater.Text) * 100.0
+		SetupData.Weather.Correction = Val(txtCorr.Text) * 100.0
+		SetupData.Weather.DensityAltitude = Val(txtDensity.Text)
+
+		SetupData.Vehicle.VType = txtChassis.Text
+		SetupData.Vehicle.Weight = Val(txtWeight.Text)
+		SetupData.Vehicle.Track = Val(txtTrack.Text)
+		SetupData.Vehicle.Wheelbase = Val(txtWheelbase.Text)
+		SetupData.Vehicle.Tires = txtTires.Text
+		SetupData.Vehicle.TireSet = Val(txtTireSet.Text)
+		SetupData.Vehicle.FrontDiameter = Val(txtFront.Text)
+		SetupData.Vehicle.RearDiameter = Val(txtRear.Text)
+		SetupData.Vehicle.LFRideHeight = Val(txtLF.Text)
+		SetupData.Vehicle.RFRideHeight = Val(txtRF.Text)
+		SetupData.Vehicle.LRRideHeight = Val(txtLR.Text)
+		SetupData.Vehicle.RRRideHeight = Val(txtRR.Text)
+
+		CloseSetupFile()
+		Me.Close()
+	End Sub
+
+	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
+		Me.Close()
+	End Sub
+
+	Private Sub frmLogTable_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+		If eventArgs.KeyCode = System.Windows.Forms.Keys.Escape Then cmdCancel.PerformClick()
 	End Sub
 End Class

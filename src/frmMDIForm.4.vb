@@ -126,6 +126,7 @@ Partial Class frmMDIForm
     End Sub
 
     Public Sub mnuTelemetry_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuTelemetry.Click
+        frmMRTelem.ShowDialog()
     End Sub
 
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick

@@ -619,7 +619,7 @@ Module modECULogger
     ''' This array is separate from SetupData.SampleRate. An unqualified SampleRate outside the
     ''' structure refers to this one.
     ''' </summary>
-    Public SampleRate() As logChannelRecord
+    Public SampleRate(1023) As logChannelRecord
     Public TelemRate() As mTelemRecord
     Public mHeader As mTelemHeader
     ' ***************************************************************************************
