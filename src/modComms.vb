@@ -695,9 +695,10 @@ ERRORTRAP:
         Year = CurrentDate.ToString("yyyy")
         MonthYear = CurrentDate.ToString("MMMyyyy")
         TimeText = TimeOfDay.ToString("hh.mm.ss tt")
-        ' GetLocalTime returns local time, so the stored FILETIME is local rather than UTC.
-        GetLocalTime(lpSystemTime)
-        lngReturn = SystemTimeToFileTime(lpSystemTime, lpFileTime)
+        ' The local time is stored as a FILETIME, so it is local rather than UTC.
+        Dim LocalFileTime As Long = DateTime.SpecifyKind(Now, DateTimeKind.Utc).ToFileTimeUtc()
+        lpFileTime.dwLowDateTime = BitConverter.ToInt32(BitConverter.GetBytes(LocalFileTime), 0)
+        lpFileTime.dwHighDateTime = CInt(LocalFileTime >> 32)
         TempSetup.LowEndTime = lpFileTime.dwLowDateTime
         TempSetup.HighEndTime = lpFileTime.dwHighDateTime
         If AutoCreateFolder = True Then
