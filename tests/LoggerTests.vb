@@ -52,7 +52,7 @@ Public Class LoggerTests
         SetPointers(h.SampleRate(0), 0, 1, 300, 1)
         SetPointers(h.SampleRate(1), 2048, 1, 100, 3)
         SetPointers(h.SampleRate(2), 4000, 3, 4000, 3)
-        Dim ecu As New EcuStandIn.Ecu()
+        Dim ecu As New Ecu()
         Dim image = Path.Combine(TempFolder(), "header.bin")
         File.Delete(image)
         Dim fn = FreeFile()
