@@ -472,12 +472,6 @@ NoImport:
 		SetupData.Weather.Temperature = Val(txtTemp.Text) * 100.0
 		SetupData.Weather.Humidity = Val(txtHumidity.Text) * 100.0
 		SetupData.Weather.Barometer = Val(txtBarometer.Text) * 100.0
-		SetupData.Weather.VaporPressure = Val(txtPv.Text) * 100.0
-		SetupData.Weather.DryAir = Val(txtPd.Text) * 100.0
-		SetupData.Weather.DewPoint = Val(txtDew.Text) * 100.0
-		SetupData.Weather.WaterGrains = Val(txtWater.Text) * 100.0
-		SetupData.Weather.Correction = Val(txtCorr.Text) * 100.0
-		SetupData.Weather.DensityAltitude = Val(txtDensity.Text)
 
 		SetupData.Vehicle.VType = txtChassis.Text
 		SetupData.Vehicle.Weight = Val(txtWeight.Text)
