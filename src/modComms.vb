@@ -704,7 +704,7 @@ ERRORTRAP:
         If AutoCreateFolder = True Then
             TrackName = RTrim(SetupData.TrackName)
             If TrackName = vbNullString Then TrackName = "Unknown"
-            Temp_Path = "C:\Power to Win 9.0\Data\" & Year & "\" & TrackName
+            Temp_Path = DataDirectory & "\" & Year & "\" & TrackName
             If DirExists(Temp_Path) = False Then MkDir(Temp_Path)
             Temp_Path = Temp_Path & "\" & CurrentTime
         Else
