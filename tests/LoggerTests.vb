@@ -89,6 +89,7 @@ Public Class LoggerTests
             DownLoadLogger()
         Finally
             socat.Kill()
+            DeleteSetting("Power to Win 9.0\Editor\ECUs", "Serial1")
         End Try
 
         ' Named month, day (hex) and seconds of the day (5 hex digits), in the folder registered for
