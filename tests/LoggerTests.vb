@@ -1,6 +1,3 @@
-' The program's forms and modules are shared state, and Mono's X11 start-up is not thread-safe.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 Public Class LoggerTests
     Private Shared Function TempFolder() As String
         Dim dir = Path.Combine(Path.GetTempPath(), "i6-logger-tests")
