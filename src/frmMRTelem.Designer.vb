@@ -136,7 +136,7 @@ Partial Class frmMRTelem
         Me.DGMaps.RowHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
         Me.DGMaps.RowHeadersWidth = 50
         Me.DGMaps.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.DGMaps.RowTemplate.Height = 16
+        Me.DGMaps.RowTemplate.Height = 18
         Me.DGMaps.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DGMaps.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.DGMaps.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
