@@ -695,15 +695,16 @@ ERRORTRAP:
         Year = CurrentDate.ToString("yyyy")
         MonthYear = CurrentDate.ToString("MMMyyyy")
         TimeText = TimeOfDay.ToString("hh.mm.ss tt")
-        ' GetLocalTime returns local time, so the stored FILETIME is local rather than UTC.
-        GetLocalTime(lpSystemTime)
-        lngReturn = SystemTimeToFileTime(lpSystemTime, lpFileTime)
+        ' The local time is stored as a FILETIME, so it is local rather than UTC.
+        Dim LocalFileTime As Long = DateTime.SpecifyKind(Now, DateTimeKind.Utc).ToFileTimeUtc()
+        lpFileTime.dwLowDateTime = BitConverter.ToInt32(BitConverter.GetBytes(LocalFileTime), 0)
+        lpFileTime.dwHighDateTime = CInt(LocalFileTime >> 32)
         TempSetup.LowEndTime = lpFileTime.dwLowDateTime
         TempSetup.HighEndTime = lpFileTime.dwHighDateTime
         If AutoCreateFolder = True Then
             TrackName = RTrim(SetupData.TrackName)
             If TrackName = vbNullString Then TrackName = "Unknown"
-            Temp_Path = "C:\Power to Win 9.0\Data\" & Year & "\" & TrackName
+            Temp_Path = DataDirectory & "\" & Year & "\" & TrackName
             If DirExists(Temp_Path) = False Then MkDir(Temp_Path)
             Temp_Path = Temp_Path & "\" & CurrentTime
         Else
