@@ -1461,7 +1461,7 @@ JustExit:
             Case "INJ. PHASE" : CorrectionIndex = 2
             Case "LAMBDA SETPOINT" : CorrectionIndex = 3
             Case "CAM POSITION", "VANOS POSITION" : CorrectionIndex = 4
-            Case Else : CorrectionIndex = -1
+            Case Else : CorrectionIndex = 5
         End Select
 BadExit:
     End Function
