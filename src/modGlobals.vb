@@ -819,7 +819,7 @@ CVLongErr:
         ExtractName = FullName
         If FullName <> "" Then
             For iPos = Nln To 0 Step -1
-                If Mid(FullName, iPos, 1) = "\" Then ExtractName = Right(FullName, Nln - iPos) : Exit Function
+                If Mid(FullName, iPos, 1) = "\" Or Mid(FullName, iPos, 1) = "/" Then ExtractName = Right(FullName, Nln - iPos) : Exit Function
             Next iPos
         End If
         ' With no backslash the loop reaches position 0, where Mid raises an error. The handler
@@ -845,7 +845,7 @@ ExtractName_Err:
         ExtractDirectory = ""
         If FullName <> "" Then
             For iPos = Nln To 0 Step -1
-                If Mid(FullName, iPos, 1) = "\" Then ExtractDirectory = Left(FullName, iPos - 1) : Exit Function
+                If Mid(FullName, iPos, 1) = "\" Or Mid(FullName, iPos, 1) = "/" Then ExtractDirectory = Left(FullName, iPos - 1) : Exit Function
             Next iPos
         End If
         Exit Function

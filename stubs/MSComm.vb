@@ -45,7 +45,7 @@ Namespace Global.MSCommLib
                 Return Math.Min(Open.Count, Short.MaxValue)
             End Get
             Set(value As Short)
-                Open.Clear()
+                If Link IsNot Nothing Then Link.Clear()
             End Set
         End Property
 
