@@ -247,6 +247,7 @@ Partial Class frmMDIForm
         Me.lblToolTip.Size = New System.Drawing.Size(41, 15)
         Me.lblToolTip.TabIndex = 17
         Me.lblToolTip.Text = "Label1"
+        Me.lblToolTip.UseCompatibleTextRendering = True
         Me.lblToolTip.Visible = False
         '
         'picMap
@@ -295,7 +296,7 @@ Partial Class frmMDIForm
         Me.DGMaps.RowHeadersDefaultCellStyle = DataGridViewCellStyle3
         Me.DGMaps.RowHeadersWidth = 70
         Me.DGMaps.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.DGMaps.RowTemplate.Height = 16
+        Me.DGMaps.RowTemplate.Height = 18
         Me.DGMaps.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DGMaps.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
         Me.DGMaps.Size = New System.Drawing.Size(124, 60)
