@@ -106,24 +106,36 @@ Public Class FlashTests
         Array.Clear(Device.Space(Ecu.CODE), &H10, 16)
         Device.Space(Ecu.CODE)(&H10) = &HE0      ' a record whose bytes already sum to 0 mod 256
         Dim hexFile = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".HEX")
-        ' The save dialog is answered as a user would: the file name, then Save.
-        Dim answer As New Windows.Forms.Timer With {.Interval = 300}
-        AddHandler answer.Tick, Sub()
-                                    Dim dialog = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).FirstOrDefault(Function(f) f.Modal)
-                                    If dialog Is Nothing Then Return
-                                    answer.Stop()
-                                    Dim controls As New List(Of Windows.Forms.Control) From {dialog}
-                                    Dim i = 0
-                                    Do While i < controls.Count
-                                        controls.AddRange(controls(i).Controls.Cast(Of Windows.Forms.Control))
-                                        i += 1
-                                    Loop
-                                    controls.OfType(Of Windows.Forms.ComboBox).First(Function(c) c.Text = "").Text = hexFile
-                                    controls.OfType(Of Windows.Forms.Button).First(Function(b) b.Text = "Save").PerformClick()
-                                End Sub
-        answer.Start()
+        ' The job runs on a thread of its own, as the program's own window thread would, with its own
+        ' main window and save dialog.
+        Dim job As New Threading.Thread(
+            Sub()
+                ' The save dialog is answered as a user would: the file name, then Save.
+                Dim answer As New Windows.Forms.Timer With {.Interval = 300}
+                AddHandler answer.Tick, Sub()
+                                            Dim dialog = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).FirstOrDefault(Function(f) f.Visible AndAlso f.Text = "Save Hex File")
+                                            If dialog Is Nothing Then Return
+                                            Dim controls As New List(Of Windows.Forms.Control) From {dialog}
+                                            Dim i = 0
+                                            Do While i < controls.Count
+                                                controls.AddRange(controls(i).Controls.Cast(Of Windows.Forms.Control))
+                                                i += 1
+                                            Loop
+                                            ' Until the dialog is built, the next tick tries again.
+                                            Dim name = controls.OfType(Of Windows.Forms.ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = Windows.Forms.ComboBoxStyle.DropDown)
+                                            Dim save = controls.OfType(Of Windows.Forms.Button).FirstOrDefault(Function(b) b.Text = "Save")
+                                            If name Is Nothing OrElse save Is Nothing Then Return
+                                            name.Text = hexFile
+                                            save.PerformClick()
+                                        End Sub
+                answer.Start()
 
-        PageReadFlashFile()
+                PageReadFlashFile()
+                answer.Stop()
+            End Sub)
+        job.SetApartmentState(Threading.ApartmentState.STA)
+        job.Start()
+        Assert.True(job.Join(60000))
 
         Dim lines = File.ReadAllLines(hexFile)
         Assert.Equal(4097, lines.Length)
