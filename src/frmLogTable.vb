@@ -457,27 +457,27 @@ NoImport:
 		If optSwitch1.Checked Then SetupData.StartSwitch = 0
 		SetupData.LoggerFlag = (SetupData.LoggerFlag And Not 3) Or IIf(chkCyclic.Checked, 1, 0) Or IIf(chkAuto.Checked, 2, 0)
 
-		SetupData.TrackName = txtName.Text
+		SetupData.TrackName = LSet(txtName.Text, 16)
 		SetupData.TrackLength = Val(txtLength.Text) * 100
 		SetupData.BeaconMask = Val(txtMask.Text)
-		SetupData.Driver = txtDriver.Text
-		SetupData.CarName = txtCar.Text
-		SetupData.Comment1 = txtComment0.Text
-		SetupData.Comment2 = txtComment1.Text
+		SetupData.Driver = LSet(txtDriver.Text, 16)
+		SetupData.CarName = LSet(txtCar.Text, 8)
+		SetupData.Comment1 = LSet(txtComment0.Text, 32)
+		SetupData.Comment2 = LSet(txtComment1.Text, 32)
 		SetupData.nSession = Val(cboSession.Text)
 		SetupData.nOuting = Val(cboNumber.Text)
 
-		SetupData.Weather.Conditions = txtConditions.Text
-		SetupData.Weather.Wind = txtWind.Text
+		SetupData.Weather.Conditions = LSet(txtConditions.Text, 32)
+		SetupData.Weather.Wind = LSet(txtWind.Text, 8)
 		SetupData.Weather.Temperature = Val(txtTemp.Text) * 100.0
 		SetupData.Weather.Humidity = Val(txtHumidity.Text) * 100.0
 		SetupData.Weather.Barometer = Val(txtBarometer.Text) * 100.0
 
-		SetupData.Vehicle.VType = txtChassis.Text
+		SetupData.Vehicle.VType = LSet(txtChassis.Text, 16)
 		SetupData.Vehicle.Weight = Val(txtWeight.Text)
 		SetupData.Vehicle.Track = Val(txtTrack.Text)
 		SetupData.Vehicle.Wheelbase = Val(txtWheelbase.Text)
-		SetupData.Vehicle.Tires = txtTires.Text
+		SetupData.Vehicle.Tires = LSet(txtTires.Text, 8)
 		SetupData.Vehicle.TireSet = Val(txtTireSet.Text)
 		SetupData.Vehicle.FrontDiameter = Val(txtFront.Text)
 		SetupData.Vehicle.RearDiameter = Val(txtRear.Text)

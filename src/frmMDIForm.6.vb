@@ -294,7 +294,9 @@ Partial Friend Class frmMDIForm
 
         filename = filename & tabMaps.TabPages(tabMaps.SelectedIndex).Text & ".gif"
 
-        memoryImage.Save(filename, System.Drawing.Imaging.ImageFormat.Gif)
+        Using fs As New IO.FileStream(filename, IO.FileMode.Create)
+            memoryImage.Save(fs, System.Drawing.Imaging.ImageFormat.Gif)
+        End Using
 
         GraphicImage.Dispose()
 

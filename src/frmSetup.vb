@@ -61,11 +61,11 @@ Public Class frmSetup
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         DGSetup.EndEdit()
         With SetupData.Vehicle
-            .VType = Cell(0)
+            .VType = LSet(Cell(0), 16)
             .Weight = Val(Cell(1))
             .Track = Val(Cell(2))
             .Wheelbase = Val(Cell(3))
-            .Tires = Cell(4)
+            .Tires = LSet(Cell(4), 8)
             .TireSet = Val(Cell(5))
             .FrontDiameter = Val(Cell(6))
             .RearDiameter = Val(Cell(7))
@@ -75,8 +75,8 @@ Public Class frmSetup
             .RRRideHeight = Val(Cell(11))
         End With
         With SetupData.Weather
-            .Conditions = Cell(12)
-            .Wind = Cell(13)
+            .Conditions = LSet(Cell(12), 32)
+            .Wind = LSet(Cell(13), 8)
             .Temperature = Val(Cell(14)) * 100.0
             .Humidity = Val(Cell(15)) * 100.0
             .Barometer = Val(Cell(16)) * 100.0
@@ -100,7 +100,7 @@ Public Class frmSetup
             .MPH1000 = Val(Cell(32)) * 100.0
             .Elapsed = Val(Cell(33)) * 1000.0
             .MPH1320 = Val(Cell(34)) * 100.0
-            .Comments = Cell(35)
+            .Comments = LSet(Cell(35), 32)
         End With
         CloseSetupFile()
     End Sub

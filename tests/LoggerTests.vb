@@ -1,6 +1,6 @@
 Public Class LoggerTests
     Private Shared Function TempFolder() As String
-        Dim dir = Path.Combine(Path.GetTempPath(), "i6-logger-tests")
+        Dim dir = Path.Combine(Path.GetTempPath(), "talneNor-logger-tests")
         Directory.CreateDirectory(dir)
         Return dir
     End Function
@@ -35,14 +35,10 @@ Public Class LoggerTests
     End Sub
 
     ''' <summary>
-    ''' A logger image on the ECU stand-in (on a pty pair): two cyclic channels, the second running
-    ''' over two segment ends, each with its write pointer inside its region.
+    ''' A logger image on the ECU stand-in: two cyclic channels, the second running over two segment
+    ''' ends, each with its write pointer inside its region.
     ''' </summary>
-    <Fact>
-    Public Sub DownloadWritesHeaderAndRotatedChannelsToTheRegisteredFolder()
-        Dim folder = Path.Combine(TempFolder(), "ecu77")
-        If Directory.Exists(folder) Then Directory.Delete(folder, True)
-        Directory.CreateDirectory(folder)
+    Private Shared Function LoggerImage() As Ecu
         Dim h As New SetupRecord
         h.Initialize()
         h.SerialNumber = 77 : h.Timer32Bit = 5000 : h.CyclicCounter = 1 : h.StandardChannels = 2
@@ -60,8 +56,11 @@ Public Class LoggerTests
         For a = 16384 To 4 * 16384 - 1
             ecu.Space(4)(a) = CByte(a * 31 Mod 251)
         Next
-        Dim before = ecu.Space(4).Take(16384).ToArray()
+        Return ecu
+    End Function
 
+    ''' <summary>Download Logger against the ECU stand-in on one end of a socat pty pair.</summary>
+    Private Shared Sub Download(ecu As Ecu, folder As String)
         Dim pty = Path.Combine(TempFolder(), "tty")
         File.Delete(pty & "A") : File.Delete(pty & "B")
         Dim socat = Process.Start("socat", "pty,link=" & pty & "A,rawer pty,link=" & pty & "B,rawer")
@@ -74,28 +73,37 @@ Public Class LoggerTests
             serve.IsBackground = True
             serve.Start()
             Environment.SetEnvironmentVariable("COM1", pty & "A")
-            SaveSetting("Power to Win 9.0\Editor\ECUs", "Serial1", "Serial", "77")
-            SaveSetting("Power to Win 9.0\Editor\ECUs", "Serial1", "Download", folder)
+            SaveSetting(AppPath & "\Editor\ECUs", "Serial1", "Serial", "77")
+            SaveSetting(AppPath & "\Editor\ECUs", "Serial1", "Download", folder)
             ecu.Answer("$"c, "$"c, Nothing) ' compiled before the host's 50 ms wait for the first answer
             MSComm1 = New MSCommLib.MSComm()
             MSComm1.PortOpen = True
             ChannelData(2) = New String(Chr(0), 64)
-            AutoCreateFolder = False
             ProtectData = False
 
             DownLoadLogger()
         Finally
             socat.Kill()
-            DeleteSetting("Power to Win 9.0\Editor\ECUs", "Serial1")
+            DeleteSetting(AppPath & "\Editor\ECUs", "Serial1")
         End Try
+    End Sub
 
+    <Fact>
+    Public Sub DownloadWritesHeaderAndRotatedChannelsToTheRegisteredFolder()
+        Dim folder = Path.Combine(TempFolder(), "ecu77")
+        If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        Directory.CreateDirectory(folder)
+        Dim ecu = LoggerImage()
+        Dim before = ecu.Space(4).Take(16384).ToArray()
+        AutoCreateFolder = False
+        Download(ecu, folder)
         ' Named month, day (hex) and seconds of the day (5 hex digits), in the folder registered for
         ' the logger's serial number; the settings point at it.
         Dim files = Directory.GetFiles(folder)
         Assert.Single(files)
         Dim name = Path.GetFileName(files(0))
         Assert.Matches("^" & Hex(Today.Month) & Hex(Today.Day).PadLeft(2, "0"c) & "[0-9A-F]{5}\.DAT$", name)
-        Assert.Equal(files(0), GetSetting("Power to Win 9.0\Setup", "Logger", "Download").Replace("\", "/"))
+        Assert.Equal(files(0), GetSetting(AppSetup, "Logger", "Download").Replace("\", "/"))
         ' The header as read, but for the end time (bytes 24-31); then each channel from its write
         ' pointer on, followed by the part before it.
         Dim dat = File.ReadAllBytes(files(0))
@@ -108,6 +116,33 @@ Public Class LoggerTests
         ' Without Protect Data each channel's write pointer is put back to its start.
         Assert.Equal(ecu.Space(4).Skip(2564).Take(4), ecu.Space(4).Skip(2568).Take(4))
         Assert.Equal(ecu.Space(4).Skip(2576).Take(4), ecu.Space(4).Skip(2580).Take(4))
+    End Sub
+
+    ''' <summary>
+    ''' Edit Logger Setup's OK with an empty track name, then the setup file read back as Send Logger
+    ''' Setup reads it: the download goes to the data folder's year\Unknown.
+    ''' </summary>
+    <Fact>
+    Public Sub DownloadAfterSetupWithoutTrackNameLandsInUnknown()
+        SetupDirectory = TempFolder()
+        For Each f In {"ECU.Cal", "CHANNEL.DSC"}
+            File.Copy(Path.Combine(StartTests.DataFolder(), "Setup", f), Path.Combine(SetupDirectory, f), True)
+        Next
+        ReadChannelNames()
+        EnableChannels()
+        OpenSetupFile()
+        Using form As New frmLogTable
+            form.Show()
+            form.txtName.Text = ""
+            form.cmdOK.PerformClick()
+        End Using
+        OpenSetupFile()
+        DataDirectory = Path.Combine(TempFolder(), "Data")
+        If Directory.Exists(DataDirectory) Then Directory.Delete(DataDirectory, True)
+        AutoCreateFolder = True
+        Download(LoggerImage(), "")
+
+        Assert.Single(Directory.GetFiles(Path.Combine(DataDirectory, Today.ToString("yyyy"), "Unknown")))
     End Sub
 
     Private Shared Sub SetPointers(ByRef r As logChannelRecord, start As Short, startExt As Short, current As Short, currentExt As Short)
