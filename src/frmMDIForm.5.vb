@@ -6,12 +6,10 @@ Partial Friend Class frmMDIForm
     End Sub
 
     ''' <summary>
-    ''' Close runs this form's closing events first. End then stops the process whatever they did,
-    ''' without running the closing events of other forms.
+    ''' Close runs this form's closing events; when none cancels, the program ends with this form.
     ''' </summary>
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
         Me.Close()
-        End
     End Sub
 
     Private Sub mnuLogin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLogin.Click
