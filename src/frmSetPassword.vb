@@ -15,7 +15,7 @@ Friend Class frmSetPassword
                 modEditor.mFile(FileID).Password = "ENCRYPTD" & UCase(Me.txtPassword1.Text)
                 modEditor.mFile(FileID).Password = modEditor.mFile(FileID).Password & Space(32 - Len(modEditor.mFile(FileID).Password))
                 modEditor.mFile(FileID).FileChanged = True
-				Me.Close()
+				Me.DialogResult = System.Windows.Forms.DialogResult.OK
 			End If
 		Else
 			MsgBox("Password verification failed, please re-enter !", MsgBoxStyle.Exclamation, "Password")
