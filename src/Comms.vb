@@ -65,6 +65,7 @@ Module Installation
 
         If AlreadyReg = False Then
             frmRegister.ShowDialog()
+            frmRegister.Dispose()
         Else
             Dim registered As Boolean = GetSetting("Power to Win 9.0", "Install", "RegisterOnServer", False)
             If registered = False Then
