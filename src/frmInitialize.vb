@@ -53,7 +53,8 @@ Partial Friend Class frmInitialize
 
         Loop
 
-        frmDownload.Close()
+        ' Dispose, not Close: Mono refuses to close another form while this dialog is the modal one.
+        frmDownload.Dispose()
 
         IniType = cboECU.SelectedIndex
 
@@ -180,7 +181,7 @@ Partial Friend Class frmInitialize
 
 InitError:
 
-        frmDownload.Close()
+        frmDownload.Dispose()
 
         frmMDIForm.Timer1.Enabled = True
 
