@@ -2414,10 +2414,11 @@ BadResponse:
         Next Page
         'figure out the file name setup)
         Temp02 = InStr(FileData, ".", CompareMethod.Binary)
-        ' The name is cut after the first "." and "TAB" is appended. With no dot, Temp03 stays
-        ' empty and that empty name is passed on.
+        ' The name is cut three characters after the first ".", so the extension keeps the case Save
+        ' wrote (names are case-exact here). With no dot, Temp03 stays empty and that empty name is
+        ' passed on.
         If Temp02 > 0 Then
-            Temp03 = Left(FileData, Temp02) & "TAB"
+            Temp03 = Left(FileData, Temp02 + 3)
         End If
         'load std data to Byte array
         For Page = 0 To ECUMAPSIZE - 1
