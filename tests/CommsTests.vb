@@ -109,4 +109,83 @@ Public Class CommsTests
         Assert.True(RequestDataPage())
         Assert.Equal(1234, Asc(Mid(ChannelData(2), 33, 1)) + 256 * Asc(Mid(ChannelData(2), 34, 1)))
     End Sub
+
+    ''' <summary>
+    ''' Runs a job with the ECU connected, on a window thread of its own as the program's menu would, with
+    ''' its own main window; answer sees each open window while the job waits on one.
+    ''' </summary>
+    Private Shared Sub RunJob(job As Action, Optional answer As Action(Of Windows.Forms.Form) = Nothing)
+        Dim t As New Threading.Thread(
+            Sub()
+                Dim tick As New Windows.Forms.Timer With {.Interval = 300}
+                AddHandler tick.Tick, Sub() Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(f) f.Visible).ToList().ForEach(answer)
+                If answer IsNot Nothing Then tick.Start()
+                Connected = True
+                job()
+                Connected = False
+                tick.Stop()
+            End Sub)
+        t.SetApartmentState(Threading.ApartmentState.STA)
+        t.Start()
+        Assert.True(t.Join(60000))
+    End Sub
+
+    Private Shared Function AllControls(c As Windows.Forms.Control) As IEnumerable(Of Windows.Forms.Control)
+        Return c.Controls.Cast(Of Windows.Forms.Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
+    <Fact>
+    Public Sub ExtractAndCompareListsTheChangedByteAtItsAddress()
+        EditorTests.LoadSample()
+        Dim map = IO.File.ReadAllBytes(IO.Path.Combine(MapDirectory, "sample.tab"))
+        map.CopyTo(Device.Space(Ecu.MAPSTORE), 0)
+        map(174) = 75
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "talneNor-compare.tab")
+        IO.File.WriteAllBytes(file, map)
+        Dim rows As String() = Nothing
+        ' The user picks the file in the Compare Map dialog, reads the list and closes it.
+        RunJob(AddressOf ExtractandCompareMap,
+               Sub(f)
+                   Dim compare = TryCast(f, frmMapCompare)
+                   If compare IsNot Nothing AndAlso compare.stbFile.Text.EndsWith("Failed") Then
+                       rows = {compare.stbFile.Text}.Concat(EditorTests.Rows(compare.lvwMap, 0, 1, 2, 3, 4, 5)).ToArray()
+                       compare.cmdCancel.PerformClick()
+                   ElseIf f.Text = "Compare Map" Then
+                       Dim name = AllControls(f).OfType(Of Windows.Forms.ComboBox).FirstOrDefault(Function(b) b.DropDownStyle = Windows.Forms.ComboBoxStyle.DropDown)
+                       Dim open = AllControls(f).OfType(Of Windows.Forms.Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Open")
+                       If name IsNot Nothing And open IsNot Nothing Then name.Text = file : open.PerformClick()
+                   End If
+               End Sub)
+        ' Byte 174 (80AEH in the ECU) is the Injection Map cell at x 3 (1500 rpm), y 2 (9.2): ECU 44, file 75.
+        Assert.Equal({"1 Bytes Failed", "80AEH|2CH|4BH|Injection Map|1500|9.2"}, rows)
+    End Sub
+
+    <Fact>
+    Public Sub SynchronizeLeavesAnEqualMapAndWritesTheECUMapUnderItsHeaderName()
+        EditorTests.LoadSample()
+        Dim map = IO.File.ReadAllBytes(IO.Path.Combine(MapDirectory, "sample.tab"))
+        map.CopyTo(Device.Space(Ecu.MAPSTORE), 0)
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "talneNor-sync-tests")
+        If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
+        IO.Directory.CreateDirectory(folder)
+        For Each name In {"CONTROL.DEF", "sample.tab"}
+            IO.File.Copy(IO.Path.Combine(MapDirectory, name), IO.Path.Combine(folder, name))
+        Next
+        Dim saved = IO.Path.Combine(folder, "sample.tab")
+        IO.File.SetLastWriteTime(saved, New DateTime(2020, 1, 1))
+        MapDirectory = folder
+        ' The map named in the ECU's header (sample.tab) is on disk and equal: nothing is written, it is opened.
+        mFile(0).FileLoaded = False
+        RunJob(AddressOf SynchronizeMaps)
+        Assert.Equal(New DateTime(2020, 1, 1), IO.File.GetLastWriteTime(saved))
+        Assert.Equal(2, IO.Directory.GetFiles(folder).Length)
+        Assert.True(mFile(0).FileLoaded)
+        ' No map under that name: the ECU's map, with a changed cell, is written there and opened.
+        IO.File.Delete(saved)
+        Device.Space(Ecu.MAPSTORE)(174) = 75
+        RunJob(AddressOf SynchronizeMaps)
+        Assert.Equal(Device.Space(Ecu.MAPSTORE), IO.File.ReadAllBytes(saved))
+        Assert.Equal(folder & "\sample.tab", mFile(0).DataFileName)
+        Assert.Equal(75, CInt(mFile(0).FileData(174)))
+    End Sub
 End Class

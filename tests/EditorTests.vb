@@ -1,6 +1,6 @@
 Public Class EditorTests
     ' Loads the shipped sample map and CONTROL.DEF through the program's own start path.
-    Private Shared Sub LoadSample()
+    Friend Shared Sub LoadSample()
         SetupDirectory = Path.Combine(StartTests.DataFolder(), "Setup")
         MapDirectory = Path.Combine(StartTests.DataFolder(), "Maps")
         ReadChannelNames()
@@ -80,5 +80,74 @@ Public Class EditorTests
         InterpolateVerticalGrid()
         Assert.Equal(40, CInt(mFile(0).FileData(156 + 16)))
         Assert.Equal(50, CInt(mFile(0).FileData(156 + 32)))
+    End Sub
+
+    ' The given columns of each row of a result list, joined by "|".
+    Friend Shared Function Rows(ByVal list As Windows.Forms.ListView, ParamArray columns() As Integer) As String()
+        Return list.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(r) String.Join("|", columns.Select(Function(c) r.SubItems(c).Text.TrimEnd()))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub CompareListsEachCellAndConstantThatDiffersWithBothValues()
+        LoadSample()
+        ' A second copy of the map in slot 1: Injection Map cell (3, 2) 4.4 to 7.5, Stage 1 Fuel 1800 to
+        ' 2000 x 0.1 (low byte at 1054).
+        FileID = 1
+        Assert.True(LoadDataFile(MapDirectory & "\sample.tab"))
+        DecalibrateData(0, 0, 3, 2, 7.5)
+        mFile(1).FileData(FunctionGroup(12).ConBlock(1).Constant(0).FileOffset) = 2000 Mod 256
+        FileID = 0
+        Using f As New frmCompare
+            f.Show()
+            Assert.Equal("Compare Result - 2 Locations Different", f.Text)
+            Assert.Equal({"Injection Map| 4.400| 7.500", "Stage 1 Fuel| 180.0| 200.0"}, Rows(f.lvwMap, 2, 5, 6))
+        End Using
+        mFile(1).FileLoaded = False
+    End Sub
+
+    <Fact>
+    Public Sub SearchFindsTheCellsAndConstantsOfAValueOrARange()
+        LoadSample()
+        Using f As New frmSearch
+            f.Show()
+            f.chkInclude.Checked = True
+            f.rbExact.Checked = True
+            f.txtExact.Text = "1.5"
+            f.cmdSearch.PerformClick()
+            ' Raw 15 x 0.1 at bytes 1045 and 1096, 150 x 0.01 at 1284.
+            Assert.Equal({"1.5|Nitrous|Nitrous Retard (Time)", "1.5|Nitrous|Stage 3 Offset", "1.5|Converter|Stage 1 Lockup Time"}, Rows(f.lvwSearch, 0, 1, 2))
+            ' A range leaves out its bounds (Stage 3 Fuel 100 and an Air Temperature cell 122). Water and
+            ' air 160 and 154 less 50 deg C at bytes 752 and 768, Stage 2 Fuel 1200 x 0.1 at 1070.
+            f.rbRange.Checked = True
+            f.TextBox1.Text = "100"
+            f.TextBox2.Text = "122"
+            f.cmdSearch.PerformClick()
+            Assert.Equal({"110|Sensor Calibration|Water Temperature", "104|Sensor Calibration|Air Temperature", "120|Nitrous|Stage 2 Fuel"}, Rows(f.lvwSearch, 0, 1, 2))
+            Assert.Equal("Search Result - 3 Matches Found", f.ToolStripStatusLabel1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesTheEditedCellTheCommentsAndTheFileNameInPlace()
+        LoadSample()
+        Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "talneNor-editor-tests")).FullName
+        File.Copy(Path.Combine(MapDirectory, "CONTROL.DEF"), Path.Combine(folder, "CONTROL.DEF"), True)
+        File.Copy(Path.Combine(MapDirectory, "sample.tab"), Path.Combine(folder, "edited.tab"), True)
+        MapDirectory = folder
+        Assert.True(LoadDataFile(folder & "\edited.tab"))
+        DecalibrateData(0, 0, 3, 2, 7.5)
+        Using f As New frmComments
+            f.Show()
+            f.txtComments1.Text = "Dyno run 3"
+            f.cmdOK.PerformClick()
+        End Using
+        SaveDataFile("")
+
+        ' The name fills the 64-byte header, the cell its byte, comment line 1 the second 32 bytes from 16128.
+        Dim saved = File.ReadAllBytes(Path.Combine(folder, "edited.tab"))
+        Assert.Equal(16384, saved.Length)
+        Assert.Equal("edited.tab".PadRight(64), Text.Encoding.ASCII.GetString(saved, 0, 64))
+        Assert.Equal(75, CInt(saved(174)))
+        Assert.Equal("Dyno run 3".PadRight(32), Text.Encoding.ASCII.GetString(saved, 16128 + 32, 32))
     End Sub
 End Class
