@@ -10,6 +10,7 @@ Public Class LicenceTests
             f.mnuCheckForUpdates.Enabled = True
             f.mnuHelp.ShowDropDown()
             Assert.False(f.mnuCheckForUpdates.Enabled)
+            f.mnuHelp.HideDropDown() ' an open menu on a disposed form breaks Mono's later forms
         End Using
     End Sub
 End Class

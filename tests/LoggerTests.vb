@@ -137,6 +137,7 @@ Public Class LoggerTests
             form.cmdOK.PerformClick()
         End Using
         OpenSetupFile()
+        Assert.Equal("", RTrim(SetupData.TrackName)) ' else the download stops at its error message
         DataDirectory = Path.Combine(TempFolder(), "Data")
         If Directory.Exists(DataDirectory) Then Directory.Delete(DataDirectory, True)
         AutoCreateFolder = True
