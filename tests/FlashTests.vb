@@ -4,23 +4,27 @@
 ''' </summary>
 Public Class FlashTests
     Private Shared ReadOnly Device As New Ecu()
-    Private Shared Pair As String
+    Private Shared Started As Boolean
+
+    ''' <summary>Serves the device on one end of a socat pty pair and names the other end as COM port n.</summary>
+    Friend Shared Sub Link(device As Ecu, port As Integer)
+        Dim pair = Path.Combine(Path.GetTempPath(), "talneNor-com" & port & "-" & Process.GetCurrentProcess().Id)
+        ' socat ends itself after 20 s without traffic, once the tests are done.
+        Process.Start("socat", "-T 20 pty,link=" & pair & "-ecu,raw,echo=0 pty,link=" & pair & "-com,raw,echo=0")
+        Do Until File.Exists(pair & "-ecu") And File.Exists(pair & "-com")
+            Threading.Thread.Sleep(50)
+        Loop
+        Dim t As New Threading.Thread(Sub() device.Serve(New FileStream(pair & "-ecu", FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1),
+                                                         New FileStream(pair & "-ecu", FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1), "$"c))
+        t.IsBackground = True
+        t.Start()
+        Environment.SetEnvironmentVariable("COM" & port, pair & "-com")
+    End Sub
 
     Public Sub New()
         ClientConnected = False
-        If Pair Is Nothing Then
-            Pair = Path.Combine(Path.GetTempPath(), "talneNor-flash-" & Process.GetCurrentProcess().Id)
-            ' socat ends itself after 20 s without traffic, once the tests are done.
-            Process.Start("socat", "-T 20 pty,link=" & Pair & "-ecu,raw,echo=0 pty,link=" & Pair & "-com,raw,echo=0")
-            Do Until File.Exists(Pair & "-ecu") And File.Exists(Pair & "-com")
-                Threading.Thread.Sleep(50)
-            Loop
-            Dim t As New Threading.Thread(Sub() Device.Serve(New FileStream(Pair & "-ecu", FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1),
-                                                             New FileStream(Pair & "-ecu", FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1), "$"c))
-            t.IsBackground = True
-            t.Start()
-            Environment.SetEnvironmentVariable("COM8", Pair & "-com")
-        End If
+        If Not Started Then Link(Device, 8)
+        Started = True
         MSComm1 = New MSCommLib.MSComm
         MSComm1.CommPort = 8
         MSComm1.PortOpen = True

@@ -7,23 +7,9 @@ Public Class ToolsTests
         Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "talneNor-tools-tests")).FullName
     End Function
 
-    ' The shipped sample map and CONTROL.DEF, loaded as the start does.
-    Private Shared Sub LoadSample()
-        SetupDirectory = Path.Combine(StartTests.DataFolder(), "Setup")
-        MapDirectory = Path.Combine(StartTests.DataFolder(), "Maps")
-        ReadChannelNames()
-        EnableChannels()
-        IdentifyChannels()
-        OpenSetupFile()
-        FileID = 0
-        SystemUnits = 1
-        FuelDisplayMode = 0
-        Assert.True(LoadDataFile(MapDirectory & "\sample.tab"))
-    End Sub
-
     <Fact>
     Public Sub MetricAndCustomUnitsShowTemperatureChannelsInCelsius()
-        LoadSample()
+        EditorTests.LoadSample()
         Dim main = talneNor.My.MyProject.Forms.frmMDIForm
         ' Raw 100 on a temperature channel (136-140): 100 x 1.8 - 58 = 122 deg F, 100 - 50 = 50 deg C.
         main.mnuImperial.PerformClick()
@@ -82,7 +68,7 @@ Public Class ToolsTests
 
     <Fact>
     Public Sub ImportedRunReplaysOnTheGridToTheCellOfItsLastSample()
-        LoadSample()
+        EditorTests.LoadSample()
         FGIndex = 0 : MBIndex = 0
         Load3DMap()
         ' A run file as the import reads it: the header at the start, then from byte 1024 each
@@ -120,17 +106,7 @@ Public Class ToolsTests
         Dim header = device.Space(Ecu.LOGGER)
         ' Laps this session 3 (0x4A), session 4, outing 1, total laps 10, pace laps 2 (0x7C).
         header(&H4A) = 3 : header(&H4C) = 4 : header(&H4E) = 1 : header(&H50) = 10 : header(&H7C) = 2
-        Dim pair = Path.Combine(TempFolder(), "pty-" & Process.GetCurrentProcess().Id)
-        ' socat ends itself after 20 s without traffic, once the test is done.
-        Process.Start("socat", "-T 20 pty,link=" & pair & "-ecu,raw,echo=0 pty,link=" & pair & "-com,raw,echo=0")
-        Do Until File.Exists(pair & "-ecu") And File.Exists(pair & "-com")
-            Threading.Thread.Sleep(50)
-        Loop
-        Dim t As New Threading.Thread(Sub() device.Serve(New FileStream(pair & "-ecu", FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1),
-                                                         New FileStream(pair & "-ecu", FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1), "$"c))
-        t.IsBackground = True
-        t.Start()
-        Environment.SetEnvironmentVariable("COM13", pair & "-com")
+        FlashTests.Link(device, 13)
         ClientConnected = False
         MSComm1 = New MSCommLib.MSComm
         MSComm1.CommPort = 13
