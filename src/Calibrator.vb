@@ -125,11 +125,19 @@ cmdCalculate_ClickError:
 		g.DrawLine(System.Drawing.Pens.Blue, x, y - 8, x, y + 8)
 		
 		g.Dispose()
+		Dim oldImage As System.Drawing.Image = Me.picCalGraph.Image
 		Me.picCalGraph.Image = New System.Drawing.Bitmap(image)
+		image.Dispose()
+		If Not oldImage Is Nothing Then oldImage.Dispose()
 		
 		Exit Sub
 		
 DrawCalGraphError: 
+		If Not g Is Nothing Then g.Dispose()
+		If Not image Is Nothing Then image.Dispose()
+		If Not Me.picCalGraph.Image Is Nothing Then Me.picCalGraph.Image.Dispose()
+		Me.picCalGraph.Image = Nothing
+		MsgBox("Error drawing calibration graph.", MsgBoxStyle.Exclamation, "Calibrator")
 	End Sub
 	
 	Private Sub DrawCalGrid(ByRef g As System.Drawing.Graphics)
@@ -207,8 +215,10 @@ DrawCalGraphError:
 			YAxisScale = 0
 		End If
 		
+		bm.Dispose()
 		Exit Sub
 		
 DrawCalGridError: 
+		If Not bm Is Nothing Then bm.Dispose()
 	End Sub
 End Class
