@@ -1,7 +1,7 @@
 Module Callbacks
     Public Delegate Function AsyncDelegate(ByVal FileName As String, ByRef threadId As Integer) As String
     Public threadId As Integer
-    Public txt As String
+    <ThreadStatic()> Public txt As String
 
     Public Sub CallbackMethod(ByVal ar As IAsyncResult)
         Dim del As AsyncDelegate
