@@ -242,6 +242,7 @@ errHandler:
 
 errHandler:
 
+    FileClose(FileNo)
     MsgBox("Error reading version file", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Version")
   End Sub
 
