@@ -12,12 +12,13 @@ Module Constants_bas
 	
     Dim CurrentConstant As System.Windows.Forms.Control
     Public myGroup As New GroupBox
+    Dim myTips As New List(Of ToolTip)
 	
 	Public Sub DoSelectedConstants()
 		' Setup a Group Box container for this Selected
 		' Main Constants Block
 		Dim Index As Short
-        Dim TT As New ToolTip
+        Dim TT As ToolTip
         Dim LabelName As System.Windows.Forms.Label
 		Dim myData As System.Windows.Forms.TextBox
 		Dim mycombo As System.Windows.Forms.ComboBox      '// combo box for sensor scale constants
@@ -31,7 +32,14 @@ Module Constants_bas
             ' Add a group box to hold the main constants buttons
             myGroup.Visible = True
             ' One shared group box is reused, so the previous block's controls are removed first.
+            Do While myGroup.Controls.Count > 0
+                myGroup.Controls(0).Dispose()
+            Loop
             myGroup.Controls.Clear()
+            For Each tip As ToolTip In myTips
+                tip.Dispose()
+            Next
+            myTips.Clear()
             myGroup.Text = RTrim(FunctionGroup(FGIndex).ConBlock(MCIndex).Name)
             myGroup.Top = 40
             myGroup.Left = 30
@@ -57,6 +65,7 @@ Module Constants_bas
                 AddHandler LabelName.MouseUp, AddressOf mylabel_MouseUp
 
                 TT = New ToolTip
+                myTips.Add(TT)
                 TT.SetToolTip(LabelName, "Click here for more help")
 
                 myData = New System.Windows.Forms.TextBox
@@ -299,7 +308,7 @@ Ends:
                 Return 5002
             Case "Boost Constants"
                 Return 5003
-            Case "Lambda Constants 1", "Lambda Constants 2"
+            Case "Lambda Constants 1"
                 Return 5004
             Case "Lambda Constants 2"
                 Return 5005
