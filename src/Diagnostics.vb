@@ -65,10 +65,14 @@ Module Diagnostics
 
             If (ECUTemp And &H20) > 0 Then
                 tempString = "Lambda Input Error"
+                tempString = ">" & tempString
+                .lvwDiagnostics.Items.Add(tempString)
             End If
 
             If (ECUTemp And &H40) > 0 Then
                 tempString = "Fuel Pressure Sensor Error"
+                tempString = ">" & tempString
+                .lvwDiagnostics.Items.Add(tempString)
             End If
 
             If (ECUTemp And &H80) > 0 Then
@@ -236,6 +240,13 @@ Module Diagnostics
             ' Skipped ignition events
             ' cdiStruct.ignitionSkippedCounter
             ECUByte = Asc(Mid$(ChannelData(Channel), 13, 1))
+
+            If ECUByte <> 0 Then
+                tempString = "Skipped ignition events"
+                mItem = .lvwDiagnostics.Items.Add(tempString)
+                mItem.SubItems.Add("")
+                mItem.SubItems.Add(CStr(ECUByte))
+            End If
 
             ' Engine protection cause
             ' cdiStruct.igProtect
