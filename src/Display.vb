@@ -276,6 +276,7 @@ PROC_ERR:
         End If
         Exit Sub
 PROC_ERR:
+        If FileNumber > 0 Then FileClose(FileNumber)
         MsgBox("Can't open file: " + FileName, MsgBoxStyle.Exclamation, "Load Setup")
     End Sub
 
@@ -324,6 +325,8 @@ PROC_ERR:
         Call FileClose(FileNumber)
         Exit Sub
 PROC_ERR:
+        If FileNumber > 0 Then FileClose(FileNumber)
+        MsgBox("Can't save file: " + FileName, MsgBoxStyle.Exclamation, "Save Setup")
     End Sub
 
     Public Function GetTemplateName(ByVal i As Short) As String
