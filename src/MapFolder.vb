@@ -395,7 +395,7 @@ ErrorHandler:
                 ' Tab texts carry five padding spaces, which RTrim removes before comparing.
                 ' Matching is by name only, and a match also selects that tab. FGIndex and
                 ' MBIndex must already point at the map.
-                If RTrim(.tabMaps.TabPages(n).Text) = RTrim(FunctionGroup(FGIndex).MapBlock(MBIndex).Name) Then
+                If RTrim(.tabMaps.TabPages(n).Text) = RTrim(FunctionGroup(FGIndex).MapBlock(MBIndex).Name) Or .tabMaps.TabPages(n).Text = RTrim(FunctionGroup(FGIndex).MapBlock(MBIndex).Name) & Space(5) & "X" Then
                     .tabMaps.SelectedIndex = n
                     Return True
                 End If
@@ -410,7 +410,7 @@ ErrorHandler:
             For n = 0 To .tabMaps.TabCount - 1
                 ' Reads FGIndex and MCIndex, which must already point at the constant; a match
                 ' also selects that tab.
-                If RTrim(.tabMaps.TabPages(n).Text) = RTrim(FunctionGroup(FGIndex).ConBlock(MCIndex).Name) Then
+                If RTrim(.tabMaps.TabPages(n).Text) = RTrim(FunctionGroup(FGIndex).ConBlock(MCIndex).Name) Or .tabMaps.TabPages(n).Text = RTrim(FunctionGroup(FGIndex).ConBlock(MCIndex).Name) & Space(5) & "X" Then
                     .tabMaps.SelectedIndex = n
                     Return True
                 End If
@@ -656,8 +656,8 @@ ErrorHandler:
                 .DGMaps.Visible = False
                 .tabMaps.TabPages(0).Text = ""
             Else
-                ' The search starts at 1, so page 0 is only ever blanked, never removed.
-                For i = 1 To .tabMaps.TabCount - 1
+                ' Pages are removed only while others remain, so one page always survives.
+                For i = 0 To .tabMaps.TabCount - 1
                     If .tabMaps.TabPages(i).Tag = NodeTag Then
                         .tabMaps.SelectedIndex = i
                         .tabMaps.TabPages.Remove(.tabMaps.SelectedTab)
@@ -680,7 +680,7 @@ ErrorHandler:
             With frmMDIForm
                 For i = 0 To NumberFunctionGroups - 1
                     For c = 0 To FunctionGroup(i).NumberMaps - 1
-                        If FunctionGroup(i).MapBlock(c).Active = True Then
+                        If FunctionGroup(i).MapBlock(c).Active = True AndAlso (FunctionGroup(i).MapBlock(c).Security = False Or mFile(FileID).VerifiedPassword = True Or SecurityLevel > 0) Then
                             ' The "00" prefix is never parsed back; only characters 4-5 and
                             ' 7-8 are read from a tab tag.
                             NewNodeTag = "00:" & Format(i, "00") & ":" & Format(c, "00")
@@ -699,7 +699,7 @@ ErrorHandler:
                         End If
                     Next c
                     For c = 0 To FunctionGroup(i).NumberCons - 1
-                        If FunctionGroup(i).ConBlock(c).Active = True Then
+                        If FunctionGroup(i).ConBlock(c).Active = True AndAlso (FunctionGroup(i).ConBlock(c).Security_Renamed = False Or mFile(FileID).VerifiedPassword = True Or SecurityLevel > 0) Then
                             NewNodeTag = "00:" & Format(i, "00") & ":" & Format(c, "00") & "C"
                             If .tabMaps.TabPages.Item(.tabMaps.TabCount - 1).Text <> "" Then
                                 .tabMaps.TabPages.Add(.tabMaps.TabCount)
@@ -745,6 +745,7 @@ ErrorHandler:
 
     Public Function GetECUType() As String
         ' Codes 0 to 20 have names; any other value returns "Unknown".
+        If Not IsNumeric(ECUData.ECUType) Then Return "Unknown"
         Select Case ECUData.ECUType
             Case Is = 0
                 Return "Race 1.0"
