@@ -78,6 +78,7 @@ Module MapGraph
         Draw3DGraph(g)
         g.Dispose()
         frmMDIForm.picMap.Image = New Bitmap(bm)
+        bm.Dispose()
     End Sub
 
     ''' <summary>
@@ -252,6 +253,7 @@ Module MapGraph
             g.DrawString(Txt, TF, Brushes.Black, CSng(XPos), CSng(YPos))
             g.DrawString(Txt, TF, Brushes.Black, CSng(XPos), CSng(YPos))
         Next i
+        TF.Dispose()
     End Sub
 
 
@@ -349,7 +351,9 @@ Module MapGraph
 
             For i = 1 To XDataPoints
                 For j = 1 To YDataPoints - 1
-                    Percent = CalibrateData(FGIndex, MBIndex, i, j) / MaxInjection
+                    Percent = CalibrateData(FGIndex, MBIndex, i, j)
+                    Percent = UnitConversion(Percent, FGIndex, MBIndex, i)
+                    Percent /= MaxInjection
                     If RainbowGraph Then
                         LineColor = GetRainbowColor(Percent)
                     Else
@@ -358,6 +362,7 @@ Module MapGraph
 
                     Dim lcz_Pen As New Pen(LineColor)
                     g.DrawLine(lcz_Pen, DataPointsX(i, j), DataPointsY(i, j), DataPointsX(i, j + 1), DataPointsY(i, j + 1))
+                    lcz_Pen.Dispose()
                 Next j
             Next i
 
@@ -373,6 +378,7 @@ Module MapGraph
                     End If
                     Dim lcz_Pen2 As New Pen(LineColor)
                     g.DrawLine(lcz_Pen2, DataPointsX(i, j), DataPointsY(i, j), DataPointsX(i + 1, j), DataPointsY(i + 1, j))
+                    lcz_Pen2.Dispose()
                 Next j
             Next i
         End If
@@ -396,6 +402,7 @@ Module MapGraph
                     Dim SB As New SolidBrush(LineColor)
                     g.FillPolygon(SB, pts)
                     g.DrawPolygon(Pens.Gray, pts)
+                    SB.Dispose()
                 Next j
             Next i
         End If
@@ -512,7 +519,6 @@ ErrHandler:
         Dim TX As Short, TY As Short
         Dim NDX As Short, SDX As Short, Swap As Short
         Dim KeyState As Short = CShort(Control.ModifierKeys \ 65536)
-        Dim XPos As Short, YPos As Short
         Dim Tmp As Point
 
         On Error GoTo ErrHandler
@@ -535,11 +541,8 @@ ErrHandler:
                             .mnuVerticalGraph.Enabled = True
                             .mnuHorizontalGraph.Enabled = False
                         End If
-                        ' Turns the click position inside picMap into form coordinates so
-                        ' GraphEdit opens at the pointer.
-                        XPos = CShort(.splitMain.SplitterDistance + .picMap.Location.X + e.Location.X)
-                        YPos = CShort(.splitMain.Location.Y + .picMap.Location.Y + e.Location.Y)
-                        .GraphEdit.Show(XPos, YPos)
+                        ' GraphEdit is shown relative to picMap so it opens at the pointer.
+                        .GraphEdit.Show(.picMap, e.Location)
                     End With
                 End If
             Case MouseButtons.Left
@@ -798,6 +801,8 @@ ErrHandler:
         UpdateStatusBar(g)
         g.Dispose()
         frmMDIForm.picMap.Image = New Bitmap(bmp)
+        bmp.Dispose()
+        TF.Dispose()
     End Sub
 
     ''' <summary>
@@ -944,6 +949,7 @@ ErrHandler:
                 g.DrawString(Txt, TF, Brushes.Black, CSng(opx), CSng(Opy))
             Case Else
         End Select
+        TF.Dispose()
     End Sub
 
     Public Sub ProcessGraphKeys(ByVal KeyCode As Keys, ByVal CtrlKey As Boolean)
