@@ -21,13 +21,13 @@ Friend Class frmAlarmEdit
 		
 		Dim Value As Single
 		
-		' Channel 0 keeps Int, which rounds down, while every other channel goes through CShort,
-		' which rounds to nearest and overflows outside the Short range, and then SaturateByte.
+		' Channel 0 keeps Int, which rounds down, while every other channel is clamped to the Short
+		' range and goes through CShort, which rounds to nearest, and then SaturateByte.
 		If SelectedChannel <> 0 Then
 			' Upper and Lower hold raw limits, set at load or by the Leave handlers, so the text
 			' boxes are not re-read here.
-			SetupData.Alarms(SelectedChannel).UpperLimit = SaturateByte(CShort(Upper))
-			SetupData.Alarms(SelectedChannel).LowerLimit = SaturateByte(CShort(Lower))
+			SetupData.Alarms(SelectedChannel).UpperLimit = SaturateByte(CShort(Math.Max(-32768.0F, Math.Min(32767.0F, Upper))))
+			SetupData.Alarms(SelectedChannel).LowerLimit = SaturateByte(CShort(Math.Max(-32768.0F, Math.Min(32767.0F, Lower))))
 		Else
 			SetupData.Alarms(SelectedChannel).UpperLimit = Int(Upper)
             SetupData.Alarms(SelectedChannel).LowerLimit = Int(Lower)
