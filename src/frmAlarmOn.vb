@@ -64,7 +64,7 @@ Friend Class frmAlarmOn
         End If
     End Sub
     Private Sub txtSpeed_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSpeed.Leave
-        If Val(txtSpeed.Text) > 2950 Then
+        If Val(txtSpeed.Text) > 295 Then
             txtSpeed.Text = FormatDecimal(295)
         ElseIf Val(txtSpeed.Text) < 0 Then
             txtSpeed.Text = FormatDecimal(0)
