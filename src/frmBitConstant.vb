@@ -326,10 +326,10 @@ Friend Class frmBitConstant
                     CheckBox2.Checked = False
                 End If
             Case "BOOST CONFIGURATION"
-                If CheckBox1.Checked = True And CheckBox2.Checked = True Then
+                If CheckBox2.Checked = True And CheckBox3.Checked = True Then
                     MsgBox("WARNING: Only one of the Boost Control modes can be selected at a time", MsgBoxStyle.Exclamation, "Boost Configuration")
-                    ' Bits 1 and 2 may not both be set, and bit 2 is the one cleared.
-                    CheckBox2.Checked = False
+                    ' Bits 2 and 3 may not both be set, and bit 3 is the one cleared.
+                    CheckBox3.Checked = False
                 End If
             Case "LAMBDA CONFIGURATION"
                 ' This counts the source choices in bits 1 to 4.
