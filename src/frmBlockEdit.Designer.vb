@@ -107,7 +107,7 @@ Partial Class frmBlockEdit
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
-        Me.CancelButton = Me.cmdOK
+        Me.CancelButton = Me.cmdCancel
         Me.ClientSize = New System.Drawing.Size(389, 107)
         Me.Controls.Add(Me.chkDont)
         Me.Controls.Add(Me.NumericUpDown)
