@@ -263,7 +263,7 @@ Friend Class frmBreakPoints
 
         ' Text copied from the grid ends in CR LF, which puts a CR at Len - 1. Any other ending
         ' gets a CR appended so the last value has a terminator.
-        If InStr(ind, clip_text, Chr(13)) <> ind Then
+        If clip_text <> "" AndAlso (ind < 1 OrElse InStr(ind, clip_text, Chr(13)) <> ind) Then
             clip_text = clip_text & Chr(13)
         End If
 
@@ -284,6 +284,7 @@ Friend Class frmBreakPoints
                     If BeginCol > FirstCol Then
                         BeginRow = BeginRow + 1
                         BeginCol = LastCol
+                        If BeginRow > DGBreak.RowCount Then Exit Do
                     End If
                     ind = ind_end + 1
                 Else
