@@ -2,6 +2,7 @@ Friend Class frmCANCal
 	Inherits System.Windows.Forms.Form
     Private tHeader As DefHeaderRecord
     Private ChlData As ChannelDefRecord
+    Private cboRow As Integer = -1
 
 
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
@@ -90,6 +91,7 @@ Friend Class frmCANCal
             cbotype.Top = R2.Top
             cbotype.Width = R2.Width
             cbotype.Visible = True
+            cboRow = r
             Try
                 ' A stored code above 3 throws here, and the list falls back to Linear.
                 cbotype.SelectedIndex = SetupData.ECUExpType(r)
@@ -105,7 +107,7 @@ Friend Class frmCANCal
         Dim r As Short = e.RowIndex
         Dim c As Short = e.ColumnIndex
 
-        If c = 3 Then
+        If c = 3 And r = cboRow Then
             ' The type is stored as soon as the cell is left, not on OK, so Cancel does not undo
             ' it.
             SetupData.ECUExpType(r) = cbotype.SelectedIndex
