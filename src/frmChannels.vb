@@ -5,7 +5,7 @@ Friend Class frmChannels
 	Inherits System.Windows.Forms.Form
 	
     Dim SortKey As String
-    Dim ItemData(1280) As Integer
+    Dim ItemData(1281) As Integer
 	
 	Public Sub LoadChannels()
 		Dim SelIndex As Short
