@@ -31,6 +31,7 @@ Friend Class frmCompare
     Dim Index As Short
     Dim Count As Short
     Dim Where As Long
+    Dim PrintRow As Short
 
     ''' <summary>
     ''' Walks groups, then maps, then constants, using the shared modEditor indices as loop
@@ -144,6 +145,12 @@ Friend Class frmCompare
 		modEditor.MCIndex = SavedCB
 		Exit Sub
 ErrorHandler: 
+		MsgBox(Err.Description)
+		Me.Text = "Compare Result - " & Count & " Locations Different"
+		modEditor.FileID = SavedID
+		modEditor.FGIndex = SavedFG
+		modEditor.MBIndex = SavedMB
+		modEditor.MCIndex = SavedCB
 	End Sub
 	
 	Sub LoadSubItems()
@@ -165,7 +172,8 @@ ErrorHandler:
 			mItem.SubItems.Add(CStr(CV(7)))
             ' The tooltip is file 0 minus file 1; 10.5 against 10.0 gives dV 0.5 before
             ' formatting.
-            Dim dv As Single = CSng(CDbl(CV(2)) - CDbl(CV(3)))
+            Dim dv As Single = 0
+            If (IsNumeric(CV(3))) Then dv = CSng(CDbl(CV(2)) - CDbl(CV(3)))
 			Dim ToolTip1 As String = "dV " & modGlobals.FormatDecimal(dv)
 			mItem.ToolTipText = ToolTip1
             Count = Count + 1
@@ -196,21 +204,22 @@ ErrorHandler:
 		Text = modGlobals.ExtractName(modEditor.mFile(0).DataFileName)
         ' File columns go in from index 5, after the five fixed columns, so each lines up with
         ' CV(2) onward.
-        If (modEditor.mFile(0).FileLoaded = True) Then lvwMap.Columns.Insert(5, "", Text, 80)
+        lvwMap.Columns.Insert(5, "", Text, If(modEditor.mFile(0).FileLoaded = True, 80, 0))
 		Text = modGlobals.ExtractName(modEditor.mFile(1).DataFileName)
-        If (modEditor.mFile(1).FileLoaded = True) Then lvwMap.Columns.Insert(6, "", Text, 80)
+        lvwMap.Columns.Insert(6, "", Text, If(modEditor.mFile(1).FileLoaded = True, 80, 0))
 		Text = modGlobals.ExtractName(modEditor.mFile(2).DataFileName)
-        If (modEditor.mFile(2).FileLoaded = True) Then lvwMap.Columns.Insert(7, "", Text, 80)
+        lvwMap.Columns.Insert(7, "", Text, If(modEditor.mFile(2).FileLoaded = True, 80, 0))
 		Text = modGlobals.ExtractName(modEditor.mFile(3).DataFileName)
-        If (modEditor.mFile(3).FileLoaded = True) Then lvwMap.Columns.Insert(8, "", Text, 80)
+        lvwMap.Columns.Insert(8, "", Text, If(modEditor.mFile(3).FileLoaded = True, 80, 0))
 		Text = modGlobals.ExtractName(modEditor.mFile(4).DataFileName)
-        If (modEditor.mFile(4).FileLoaded = True) Then lvwMap.Columns.Insert(8, "", Text, 80)
+        lvwMap.Columns.Insert(9, "", Text, If(modEditor.mFile(4).FileLoaded = True, 80, 0))
 		Text = modGlobals.ExtractName(modEditor.mFile(5).DataFileName)
-        If (modEditor.mFile(5).FileLoaded = True) Then lvwMap.Columns.Insert(10, "", Text, 80)
+        lvwMap.Columns.Insert(10, "", Text, If(modEditor.mFile(5).FileLoaded = True, 80, 0))
 		Call DisplayData()
     End Sub
 
     Private Sub cmdPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        PrintRow = 0
         PrintDocument1.Print()
     End Sub
 
@@ -220,7 +229,7 @@ ErrorHandler:
         Dim LineY As Integer = 10
         Dim i As Short
         Dim j As Short
-        For i = 0 To lvwMap.Items.Count - 1
+        For i = PrintRow To lvwMap.Items.Count - 1
             ' Address, group and name are padded to fixed widths of 20, 32 and 40 characters; rows
             ' are 20 units apart starting at y = 10.
             j = 20 - Len(lvwMap.Items(i).Text)
@@ -231,10 +240,17 @@ ErrorHandler:
             TempString = TempString & lvwMap.Items(i).SubItems(2).Text & Space(j)
             e.Graphics.DrawString(TempString, PrintFont, Brushes.Black, 10, LineY)
             LineY = LineY + 20
+            If (LineY + 20 > e.MarginBounds.Bottom) And (i < lvwMap.Items.Count - 1) Then
+                PrintRow = i + 1
+                e.HasMorePages = True
+                Exit For
+            End If
         Next
+        PrintFont.Dispose()
         If e.HasMorePages Then
             Exit Sub
         End If
+        PrintRow = 0
     End Sub
     Private Sub cmdClose_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Close()
