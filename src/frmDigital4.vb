@@ -47,19 +47,18 @@ Friend Class frmDigital4
         On Error GoTo SaveError
 
         'write expansion digitals
-        SetupData.Digital(0).Type = 2 ^ (Me.cboType0.SelectedIndex)
+        SetupData.Digital(0).Type = 2 ^ (Me.cboType0.SelectedIndex) + 2 ^ (8 + Me.cboTrig0.SelectedIndex)
         ' Each type is stored as a single bit chosen by the list position. For example, Speed at
         ' index 2 is stored as 4.
-        SetupData.Digital(1).Type = 2 ^ (Me.cboType1.SelectedIndex)
-        SetupData.Digital(2).Type = 2 ^ (Me.cboType2.SelectedIndex)
-        SetupData.Digital(3).Type = 2 ^ (Me.cboType3.SelectedIndex)
+        SetupData.Digital(1).Type = 2 ^ (Me.cboType1.SelectedIndex) + 2 ^ (8 + Me.cboTrig1.SelectedIndex)
+        SetupData.Digital(2).Type = 2 ^ (Me.cboType2.SelectedIndex) + 2 ^ (8 + Me.cboTrig2.SelectedIndex)
+        SetupData.Digital(3).Type = 2 ^ (Me.cboType3.SelectedIndex) + 2 ^ (8 + Me.cboTrig3.SelectedIndex)
         ' Diameter in inches becomes circumference in millimetres. For example, 25 in × 25.4 ×
-        ' 3.141592 ≈ 1994.9. Non-numeric text raises an error here and jumps to SaveError. Any
-        ' digitals already written keep their new values, and CloseSetupFile is not reached.
-        SetupData.Digital(0).Circumference = CVLong(Val(Me.txtCirc0.Text * 25.4 * 3.141592))
-        SetupData.Digital(1).Circumference = CVLong(Val(Me.txtCirc1.Text * 25.4 * 3.141592))
-        SetupData.Digital(2).Circumference = CVLong(Val(Me.txtCirc2.Text * 25.4 * 3.141592))
-        SetupData.Digital(3).Circumference = CVLong(Val(Me.txtCirc3.Text * 25.4 * 3.141592))
+        ' 3.141592 ≈ 1994.9. Non-numeric text is read as 0.
+        SetupData.Digital(0).Circumference = CVLong(Val(Me.txtCirc0.Text) * 25.4 * 3.141592)
+        SetupData.Digital(1).Circumference = CVLong(Val(Me.txtCirc1.Text) * 25.4 * 3.141592)
+        SetupData.Digital(2).Circumference = CVLong(Val(Me.txtCirc2.Text) * 25.4 * 3.141592)
+        SetupData.Digital(3).Circumference = CVLong(Val(Me.txtCirc3.Text) * 25.4 * 3.141592)
         SetupData.Digital(0).Teeth = Val(Me.txtTeeth0.Text)
         SetupData.Digital(1).Teeth = Val(Me.txtTeeth1.Text)
         SetupData.Digital(2).Teeth = Val(Me.txtTeeth2.Text)
@@ -69,7 +68,7 @@ Friend Class frmDigital4
         CloseSetupFile()
         Exit Sub
 SaveError:
-
+        MsgBox(Err.Description)
     End Sub
     Private Sub frmDigital4_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = e.KeyCode
@@ -207,7 +206,7 @@ SaveError:
 
     End Sub
 
-    Private Sub txtCirc_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtCirc0.Leave
+    Private Sub txtCirc_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtCirc0.Leave, txtCirc1.Leave, txtCirc2.Leave, txtCirc3.Leave
         Dim text As String
 
         text = eventSender.text
@@ -221,7 +220,7 @@ SaveError:
         End If
     End Sub
 
-    Private Sub txtTeeth_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTeeth0.Leave
+    Private Sub txtTeeth_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTeeth0.Leave, txtTeeth1.Leave, txtTeeth2.Leave, txtTeeth3.Leave
         Dim text As String
         Dim Index As Short
 
