@@ -77,6 +77,7 @@ Friend Class frmECUCal
         ' Grid row 0 is channel 128, so rows 0 to 63 cover channels 128 to 191.
         Dim ch As Integer = e.RowIndex + 128
         Dim defName As String
+        If e.RowIndex < 0 Then Exit Sub
 
         Select Case e.ColumnIndex
             Case 0  'channel name
