@@ -21,7 +21,7 @@ Friend Class frmECUPaths
 		End If
 		
 		CMDialog1.Description = "Select the directory that you want to use."
-		CMDialog1.SelectedPath = MapDirectory
+		CMDialog1.SelectedPath = ReturnPath
 		CMDialog1.ShowNewFolderButton = False
 		
 		' Show the folder browser dialog.
@@ -208,7 +208,7 @@ ErrHand:
 						End If
 					End If
 				Loop While nLoop
-				MkDir(sPath)
+				If Strings.Right(sPath, 1) <> "\" Then MkDir(sPath)
 			Else
 				' Declining to create the folder also clears the box.
 				eventSender.text = ""
