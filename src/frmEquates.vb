@@ -6,6 +6,8 @@ Imports System.Drawing.Printing
 
 Friend Class frmEquates
 	Inherits System.Windows.Forms.Form
+
+    Private SaveFailed As Boolean
 	
     Private Sub frmEquates_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
@@ -22,11 +24,29 @@ Friend Class frmEquates
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         ' Saving and then loading is what copies grid edits into the Equate fields, because the
-        ' load reads back the file just written. The load only sets equates named in the file and
-        ' never clears one.
+        ' load reads back the file just written. The load only sets equates named in the file, so
+        ' the visible equates are cleared first and a blanked cell clears its equate.
         SaveChannelEquates()
+        If SaveFailed Then
+            MsgBox("The channel equates could not be saved.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        ClearVisibleEquates()
         LoadChannelEquates()
         Me.Close()
+    End Sub
+
+    Private Sub ClearVisibleEquates()
+        Dim a, b, k As Integer
+        For a = 0 To NumberFunctionGroups - 1
+            For b = 0 To FunctionGroup(a).NumberCons - 1
+                If Not FunctionGroup(a).ConBlock(b).Hidden Then
+                    For k = 0 To FunctionGroup(a).ConBlock(b).Dimensions - 1
+                        FunctionGroup(a).ConBlock(b).Constant(k).Equate = ""
+                    Next k
+                End If
+            Next b
+        Next a
     End Sub
 
     ''' <summary>
@@ -159,6 +179,7 @@ Friend Class frmEquates
     Sub SaveChannelEquates()
 
         On Error GoTo L0
+        SaveFailed = False
 
         Dim k As Short
         Dim FileNum As Short
@@ -202,6 +223,7 @@ Friend Class frmEquates
         Exit Sub
 
 L0:
+        SaveFailed = True
 
     End Sub
 
@@ -233,9 +255,8 @@ L0:
 
         While Not EOF(FileNum)
 
-            ' Input reads only up to a comma or the line end, so text after a comma arrives as a
-            ' separate item.
-            Input(FileNum, Temp2)
+            ' LineInput reads the whole line, commas included.
+            Temp2 = LineInput(FileNum)
             If InStr(Temp2, "EFI Channel Equates") > 0 Then
                 Continue While
             End If
@@ -257,11 +278,10 @@ L0:
                         If Not FunctionGroup(i).ConBlock(j).Hidden Then
 
                             For k = 0 To FunctionGroup(i).ConBlock(j).Dimensions - 1
-                                ' The match is by substring, so every visible constant whose name
-                                ' contains Temp gets this equate.
-                                x = InStr(FunctionGroup(i).ConBlock(j).Constant(k).Name, Temp)
+                                ' Only the visible constant whose name equals Temp gets this equate.
+                                x = StrComp(Trim$(FunctionGroup(i).ConBlock(j).Constant(k).Name), Trim$(Temp), CompareMethod.Binary)
 
-                                If x > 0 Then
+                                If x = 0 Then
                                     FunctionGroup(i).ConBlock(j).Constant(k).Equate = Temp3
                                 End If
 
