@@ -14,6 +14,7 @@ Partial Friend Class frmInitialize
         Dim addr As Integer
         Dim Response As String
         Dim K As Integer
+        Dim WaitStart As Date
 
         ' Any error jumps to InitError. Writes that already went through stay in the unit.
         On Error GoTo InitError
@@ -45,11 +46,14 @@ Partial Friend Class frmInitialize
 
         frmDownload.Show()
 
-        ' This only exits once ECUConnected returns True, so the writes below go to the restarted
-        ' unit.
+        ' The writes below only run once ECUConnected returns True, so they go to the restarted
+        ' unit. If it does not come back in time, the error path runs instead.
+        WaitStart = Now
         Do While ECUConnected() = False
 
             frmDownload.Label1.Text = "Waiting for ECU to-restart ..."
+            frmDownload.Refresh()
+            If Now > WaitStart.AddSeconds(30) Then Err.Raise(vbObjectError + 1)
 
         Loop
 
