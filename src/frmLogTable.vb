@@ -344,6 +344,7 @@ ErrorHandler:
 		
 		Exit Sub
 NoImport: 
+		If fn > 0 Then FileClose(fn)
 		MsgBox("Error reading weather data file", MsgBoxStyle.Exclamation, "Weather")
 	End Sub
 
