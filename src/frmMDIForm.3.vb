@@ -148,10 +148,9 @@ Partial Friend Class frmMDIForm
         Dim Compare As New frmCompare
 
         If (mFile(FileID).FileLoaded) Then
-            ' The dialog opens as soon as any of slots 1 to 5 holds a loaded file. Slot 0 is not
-            ' scanned in this loop.
-            For Temp As Short = 1 To 5
-                If (mFile(Temp).FileLoaded) Then Compare.ShowDialog() : Return
+            ' The dialog opens as soon as any slot other than the selected one holds a loaded file.
+            For Temp As Short = 0 To 5
+                If (Temp <> FileID AndAlso mFile(Temp).FileLoaded) Then Compare.ShowDialog() : Return
             Next Temp
             MsgBox("At least 2 maps must be loaded to use this function", MsgBoxStyle.Exclamation, "Compare Maps")
         Else
