@@ -184,10 +184,12 @@ Partial Class frmMDIForm
             SaveFileID = FileID
             FileID = NextAvailableID()
             ' A file whose path is already open in a slot is not loaded a second time.
-            If MapNotLoaded(FileName) Then
+            If Not mFile(FileID).FileLoaded AndAlso MapNotLoaded(FileName) Then
                 If Not LoadDataFile(FileName) Then
                     FileID = SaveFileID
                 End If
+            Else
+                FileID = SaveFileID
             End If
             LoadFileComboBox()
         End If
@@ -248,11 +250,13 @@ CancelError:
         Exit Sub
 CancelError:
 
-        ' Only error 76 resumes. Any other error ends the sub without a message.
+        ' Only error 76 resumes. Any other error is reported and ends the sub.
         Select Case Err.Number
             Case 76
                 CurDir(My.Application.Info.DirectoryPath)
                 Resume Next
+            Case Else
+                MsgBox("Error : " & Err.Description, MsgBoxStyle.Exclamation, "Replace File")
         End Select
 
     End Sub
@@ -359,6 +363,7 @@ CancelError:
         Else
             ToolTip1.SetToolTip(tabMaps, "")
         End If
+        fnt.Dispose()
     End Sub
 
     Private Sub tabMaps_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tabMaps.MouseDown
@@ -409,7 +414,7 @@ CancelError:
     End Sub
 
     Private Sub mnuProperties_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuProperties.Click, mnuProperties2.Click
-        If mFile(0).FileLoaded = True Then
+        If mFile(FileID).FileLoaded = True Then
             ReturnString = mFile(FileID).DataFileName
             frmProperties.ShowDialog()
         End If
