@@ -118,7 +118,7 @@ Partial Friend Class frmMDIForm
         ' ADD A CARRIAGE RETURN TO THE LAST CELL
         pos = Len(txt) - 1
         'look for carrage return char 13
-        If InStr(pos, txt, Chr(13)) <> pos Then
+        If txt <> "" AndAlso (pos < 1 OrElse InStr(pos, txt, Chr(13)) <> pos) Then
             ' Reached when the character before the last is not a CR. Copied rows end in CR LF, so
             ' "1 TAB 2 CR LF" has its CR at position 4 of 5 and is left alone, while "1 TAB 2"
             ' becomes "1 TAB 2 CR" so its last value is still followed by a delimiter.
@@ -155,6 +155,7 @@ Partial Friend Class frmMDIForm
                     If NewColumn > dStartColumnIndex Then
                         NewRow = NewRow + 1
                         NewColumn = dEndColumnIndex
+                        If NewRow >= DGMaps.RowCount Then Exit Do
                     End If
 
                     i = pos + 1
@@ -473,7 +474,7 @@ Partial Friend Class frmMDIForm
 
         ' Any run-time error jumps to asdf, for example an offset plus index beyond the Short
         ' range of 32767, or a map or constant index missing from the source group. Bytes already
-        ' copied stay, the map is not redrawn and FileChanged is not set.
+        ' copied stay, and the user is told the paste did not complete.
         On Error GoTo asdf
 
         If tmpFGIndex <> CopyFGIndex Then
@@ -512,6 +513,11 @@ Partial Friend Class frmMDIForm
         mFile(FileID).FileChanged = True
         Exit Sub
 asdf:
+        MsgBox("Paste Group did not complete: " & Err.Description, MsgBoxStyle.Exclamation, "Paste Group")
+        If mb > 0 Or dc > 0 Or i > 0 Then
+            mFile(FileID).FileChanged = True
+            DoSelectedMap()
+        End If
 
 
     End Sub
@@ -522,8 +528,8 @@ asdf:
         Dim answer As Integer
         Dim sourcedata, destdata As Short
 
-        ' Errors, including a Short overflow of offset plus index, end the paste at fgf without a
-        ' message. Bytes already copied stay and FileChanged is not set.
+        ' Errors, including a Short overflow of offset plus index, end the paste at fgf with a
+        ' message. Bytes already copied stay.
         On Error GoTo fgf
 
         ' Copy all map data
@@ -546,6 +552,11 @@ asdf:
 
         Exit Sub
 fgf:
+        MsgBox("Paste Map did not complete: " & Err.Description, MsgBoxStyle.Exclamation, "Paste Map")
+        If i > 0 Then
+            mFile(FileID).FileChanged = True
+            DoSelectedMap()
+        End If
 
 
     End Sub
@@ -572,7 +583,7 @@ fgf:
         ' Unlike the map and group pastes, the view is not redrawn here.
         mFile(FileID).FileChanged = True
 fgf:
-
+        If Err.Number <> 0 Then MsgBox("Paste Constant did not complete: " & Err.Description, MsgBoxStyle.Exclamation, "Paste Map")
 
     End Sub
 
