@@ -517,9 +517,9 @@ RestoreError:
         ' This is the ratio of the two channel rates. For example, 100 / 50 gives 2, so sample 10
         ' reads index 20 of the RPM channel data.
         TimeFactor = ImportChannelRecord(RPMChannel).Frequency / ImportChannelRecord(TPSChannel).Frequency
-        LastSample = ImportChannelRecord(RPMChannel).Samples
+        LastSample = ImportChannelRecord(TPSChannel).Samples
 
-        ' The loop runs once per RPM channel sample.
+        ' The loop runs once per throttle channel sample.
         For FirstSample = 0 To LastSample - 1
 
             'Calculate throttle angle
@@ -536,7 +536,7 @@ RestoreError:
                             MoveCursor(MapCounter, RowCounter)
                             ' Frequency is treated as samples per millisecond. With Frequency 1,
                             ' sample 500 shows "00.50".
-                            Time = FirstSample * (1 / (1000 * ImportChannelRecord(RPMChannel).Frequency))
+                            Time = FirstSample * (1 / (1000 * ImportChannelRecord(TPSChannel).Frequency))
                             lblImport.Text = "Simulation Time : " & Format(Time, "00.00") & " sec"
                             ' Speed 0, 1 and 2 give 20, 40 and 80 ms per sample. Any other value
                             ' replays with no delay.
@@ -593,7 +593,7 @@ RestoreError:
 
         ' This is the same frequency ratio and sample indexing as in ProcessRunData.
         TimeFactor = ImportChannelRecord(RPMChannel).Frequency / ImportChannelRecord(TPSChannel).Frequency
-        LastSample = ImportChannelRecord(RPMChannel).Samples
+        LastSample = ImportChannelRecord(TPSChannel).Samples
 
         For FirstSample = 0 To LastSample - 1
 
@@ -604,7 +604,7 @@ RestoreError:
             ' Unlike the map replay, every sample moves the cursor and waits, even when it falls
             ' outside the grid.
             MoveGridCursor(ThrottleValue, MAPValue)
-            Time = FirstSample * (1 / (1000 * ImportChannelRecord(RPMChannel).Frequency))
+            Time = FirstSample * (1 / (1000 * ImportChannelRecord(TPSChannel).Frequency))
             lblImport.Text = "Simulation Time : " & Format(Time, "00.00") & " sec"
             Select Case speed
                 Case 0
