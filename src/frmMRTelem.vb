@@ -15,10 +15,10 @@ Friend Class frmMRTelem
             ' The chosen rate applies to every row where either cell is selected.
             If DGMaps.Item(1, i).Selected Or DGMaps.Item(0, i).Selected Then
                 Dim ChannelID As Integer = DGMaps(1, i).Tag
-                SampleRate(ChannelID).SampleRate = ReturnIndex
+                TelemRate(ChannelID).SampleRate = ReturnIndex
                 ' Codes below 10 are real rates. Anything else, such as 255, counts as off.
-                If (SampleRate(ChannelID).SampleRate < 10) Then
-                    DGMaps.Item(1, i).Value = ConvertRate(SampleRate(ChannelID).SampleRate)
+                If (TelemRate(ChannelID).SampleRate < 10) Then
+                    DGMaps.Item(1, i).Value = ConvertRate(TelemRate(ChannelID).SampleRate)
                     DGMaps.Rows(i).Cells(1).Style.ForeColor = Color.Blue
                 Else
                     DGMaps.Item(1, i).Value = "Off"
@@ -44,19 +44,19 @@ Friend Class frmMRTelem
         Dim CRC As Integer
         Dim X As Short
         Dim PointIndex As Short
-        Dim ChannelID As Byte
+        Dim ChannelID As Integer
 
         CRC = 0
         For PointIndex = 0 To 31
             For X = 0 To 15
-                ChannelID = CByte(SetupData.MRTelemetry(PointIndex).ChannelID(X))
+                ChannelID = SetupData.MRTelemetry(PointIndex).ChannelID(X)
                 CRC = CRC + ChannelID
             Next X
         Next PointIndex
 
         ' This sums every slot value across all 32 packets and keeps the low 16 bits. Any error
         ' skips this Return, so the function then yields 0.
-        Return CRC Mod 65536
+        Return CRC And &HFFFF
 Exit_Function:
 
     End Function
@@ -88,7 +88,7 @@ Exit_Function:
         ReDim PacketLength(31)
         For mbps = 3 To 9
             For ChannelIndex = 0 To 1023
-                If SampleRate(ChannelIndex).SampleRate = mbps Then
+                If TelemRate(ChannelIndex).SampleRate = mbps Then
                     HasChannels = False
                     For X = 0 To 31
                         For Y = 0 To 15
@@ -107,7 +107,7 @@ Exit_Function:
                                     ' Codes 8 and 9 appear once per 32 packets. For example, code
                                     ' 5 starting at packet 1 lands in packets 1, 5, 9 and so on up
                                     ' to 29.
-                                    Select Case SampleRate(ChannelIndex).SampleRate
+                                    Select Case TelemRate(ChannelIndex).SampleRate
                                         Case 3
                                             ListIndex = CShort(ListIndex + 1)
                                         Case 4
@@ -131,7 +131,7 @@ Clear_List:
                     ' A channel that found no space anywhere is switched off (255), and the caller
                     ' is told that the bandwidth was exceeded.
                     If HasChannels = False Then
-                        SampleRate(ChannelIndex).SampleRate = 255
+                        TelemRate(ChannelIndex).SampleRate = 255
                         LoadPackets = False
                     End If
                 End If
@@ -313,19 +313,19 @@ Exit_Function:
         ' The first pass only counts rows. The grid needs its full row count before cells can be
         ' filled by index.
         DGMaps.RowCount = 0
-        For ChannelIndex = 0 To 1022
+        For ChannelIndex = 0 To 1023
             If Channel(ChannelIndex).Enabled Then
                 DGMaps.RowCount = DGMaps.RowCount + 1
             End If
         Next ChannelIndex
 
         RowIndex = 0
-        For ChannelIndex = 0 To 1022
+        For ChannelIndex = 0 To 1023
             If Channel(ChannelIndex).Enabled Then
                 DGMaps.Rows(RowIndex).HeaderCell.Value = Format(ChannelIndex, "000")
                 DGMaps.Item(0, RowIndex).Value = Channel(ChannelIndex).Label
                 If (TelemRate(ChannelIndex).SampleRate < 10) Then
-                    DGMaps.Item(1, RowIndex).Value = ConvertRate(SampleRate(ChannelIndex).SampleRate)
+                    DGMaps.Item(1, RowIndex).Value = ConvertRate(TelemRate(ChannelIndex).SampleRate)
                     DGMaps.Rows(RowIndex).Cells(1).Style.ForeColor = Color.Blue
                 Else
                     DGMaps.Item(1, RowIndex).Value = "Off"
