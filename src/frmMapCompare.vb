@@ -9,7 +9,7 @@ Friend Class frmMapCompare
     Public Sub DisplayData(ByRef FileName As String)
         Dim x As String
         Dim y As String
-        ' Any error leaves the sub silently, and the status text is not updated.
+        ' Any error is reported, and the status text shows the count found so far.
         On Error GoTo SortItemsError
         Label1.Text = FileName
         Dim FileNum As Short = FreeFile()
@@ -50,6 +50,9 @@ REM - clear listview
         stbFile.Text = lvwMap.Items.Count & " Bytes Failed"
         Exit Sub
 SortItemsError:
+        If FileNum <> 0 Then FileClose(FileNum)
+        stbFile.Text = lvwMap.Items.Count & " Bytes Failed"
+        MsgBox(Err.Description)
     End Sub
     Public Sub CompareMap()
         Dim FileName As String
