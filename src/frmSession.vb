@@ -20,15 +20,14 @@ Friend Class frmSession
 
         ' Empty or non-numeric text gives Val 0, so the value clamps to 0.
         If Temp < 0 Then Temp = 0
-        ' Counters are shown one-based and stored zero-based. Only the low byte is kept, so an
-        ' entry of 300 stores 299 Mod 256 = 43.
+        ' Counters are shown one-based and stored zero-based, low byte first.
         DataBytes(0) = CByte(Temp Mod 256)
-        DataBytes(1) = CByte(0)
+        DataBytes(1) = CByte((Temp \ 256) Mod 256)
 
         Temp = Val(txtOuting.Text) - 1
         If Temp < 0 Then Temp = 0
         DataBytes(2) = CByte(Temp Mod 256)
-        DataBytes(3) = CByte(0)
+        DataBytes(3) = CByte((Temp \ 256) Mod 256)
 
 
         ' The laps field shows TotalLaps + LapCount + 1, so this turns it back into the stored
@@ -36,7 +35,7 @@ Friend Class frmSession
         Temp = Val(txtLaps.Text) - LapCount - 1
         If Temp < 0 Then Temp = 0
         DataBytes(4) = CByte(Temp Mod 256)
-        DataBytes(5) = CByte(0)
+        DataBytes(5) = CByte((Temp \ 256) Mod 256)
 
         Call K0R_BlockWriteData(6, &H4C, 4)
 
@@ -44,7 +43,7 @@ Friend Class frmSession
         Temp = Val(txtPace.Text)
         If Temp < 0 Then Temp = 0
         DataBytes(0) = CByte(Temp Mod 256)
-        DataBytes(1) = CByte(0)
+        DataBytes(1) = CByte((Temp \ 256) Mod 256)
         Call K0R_BlockWriteData(2, &H7C, 4)
 
         cmdCancel.PerformClick()
