@@ -542,8 +542,13 @@ ERRORTRAP:
         PrintLine(HeaderFile, Temp02)
         FileClose(HeaderFile)
         Exit Sub
-' Any error leaves without a message.
+' Any error closes the header file, shows a message and is passed on to the caller.
 ERRORTRAP:
+        Temp = Err.Number
+        Temp03 = Err.Description
+        FileClose(HeaderFile)
+        MsgBox("Error partitioning logger memory", MsgBoxStyle.Exclamation, "Partition Memory")
+        Err.Raise(Temp, , Temp03)
     End Sub
     ''' <summary>
     ''' Reads BytesToRead bytes from Start and ExtAddress in 1024-byte blocks and appends them to
@@ -778,7 +783,7 @@ ERRORTRAP:
         DataBytes(17) = Nothing
         K0R_BlockWriteData(COUNTERBUFFER, COUNTERBUFFER, 4)
         DataBytes(0) = SaturateByte(TempSetup.PaceLaps) Mod CONFIGBUFFER
-        DataBytes(1) = SaturateByte(TempSetup.PaceLaps) / CONFIGBUFFER
+        DataBytes(1) = SaturateByte(TempSetup.PaceLaps) \ CONFIGBUFFER
         ' Two bytes go to address 64 + 60 = 124.
         K0R_BlockWriteData(2, COUNTERBUFFER + 60, 4)
 ' Shared exit, also reached on success: clears Downloading and restarts both timers.
@@ -927,6 +932,8 @@ READERROR:
             K0R_BlockWriteData(12, COUNTERBUFFER, 4)
             FileClose(SetupFile)
             Kill("Setup.tmp")
+        Else
+            MsgBox("Error reading logger memory size. Setup not sent.", MsgBoxStyle.Exclamation, "Send Setup")
         End If
         frmDownload.Close()
         Exit Sub
@@ -1101,7 +1108,7 @@ ERRORTRAP:
 
         bv = Asc(Mid(ChannelData(1), COUNTERBUFFER - 18, 1))
         Display.Channel(CONFIGBUFFER - 65).BitData = bv
-        Display.Channel(CONFIGBUFFER - 65).CalData = CalibrateValue(bv, ch)
+        Display.Channel(CONFIGBUFFER - 65).CalData = CalibrateValue(bv, CONFIGBUFFER - 65)
 
         ct = 1
         ch = 160
@@ -1355,6 +1362,10 @@ CancelHit:
             Case 76
                 CurDir(My.Application.Info.DirectoryPath)
                 Resume Next
+            Case Else
+                frmDownload.Close()
+                frmMDIForm.Timer1.Enabled = True
+                MsgBox("Error loading hex file", MsgBoxStyle.Exclamation, "Load Hex file")
         End Select
         Exit Sub
     End Sub
@@ -1379,6 +1390,7 @@ CancelHit:
         Dim Temp05 As Integer
         Dim StartingPage As Short
         Dim PageCounter As Integer
+        On Error GoTo ERRORTRAP
 
         TempStr = ""
         BytesInFile = 24576 '3 pages
@@ -1442,6 +1454,12 @@ CancelHit:
             MsgBox("Error writing Hex file", MsgBoxStyle.Exclamation, "Hex Load")
         End If
         frmDownload.Close()
+        Exit Sub
+ERRORTRAP:
+        Temp01 = Err.Number
+        TempStr = Err.Description
+        FileClose(SourceFile)
+        Err.Raise(Temp01, , TempStr)
     End Sub
     ''' <summary>
     ''' eType 0 selects the 32k writer; any other value selects the 64k writer.
@@ -1471,6 +1489,10 @@ CancelHit:
             Case 76
                 CurDir(My.Application.Info.DirectoryPath)
                 Resume Next
+            Case Else
+                frmDownload.Close()
+                frmMDIForm.Timer1.Enabled = True
+                MsgBox("Error loading flash file", MsgBoxStyle.Exclamation, "Load Flash File")
         End Select
         Exit Sub
     End Sub
@@ -1497,6 +1519,7 @@ CancelHit:
         Dim PageCounter As Integer
         Dim ErrorMsg As String
 
+        On Error GoTo BADFILE
         TempStr = ""
         BytesInFile = 24576 '3 pages
         Dim FileByte(BytesInFile) As Short
@@ -1570,6 +1593,12 @@ CancelHit:
 ERRORTRAP:
         frmDownload.Close()
         MsgBox(ErrorMsg, vbExclamation, "Flash Write")
+        Exit Sub
+BADFILE:
+        Temp01 = Err.Number
+        TempStr = Err.Description
+        FileClose(SourceFile)
+        Err.Raise(Temp01, , TempStr)
     End Sub
     ''' <summary>
     ''' The window is 8192 to 65519, so BytesInFile is 65536 - 8192 = 57344. It erases blocks 4 to
@@ -1595,6 +1624,7 @@ ERRORTRAP:
         Dim ErrorMsg As String
         Dim Length As Integer
 
+        On Error GoTo BADFILE
         TempStr = ""
         BytesInFile = 57344
         Dim FileByte(BytesInFile) As Short
@@ -1669,6 +1699,12 @@ ERRORTRAP:
 ERRORTRAP:
         frmDownload.Close()
         MsgBox(ErrorMsg, vbExclamation, "Flash Write")
+        Exit Sub
+BADFILE:
+        Temp01 = Err.Number
+        TempStr = Err.Description
+        FileClose(SourceFile)
+        Err.Raise(Temp01, , TempStr)
     End Sub
 
     ''' <summary>
@@ -1803,6 +1839,8 @@ ERRORTRAP:
             frmMDIForm.Timer1.Enabled = True
             FileClose(TargetFile)
             frmDownload.Close()
+        Else
+            frmMDIForm.Timer1.Enabled = True
         End If
         Exit Sub
 ERRORTRAP:
@@ -1996,8 +2034,8 @@ ERRORTRAP:
     End Sub
     ''' <summary>
     ''' Requests the current live page with "#". The reply is 67 bytes: start byte, length, 64 data
-    ''' bytes and checksum. The data is stored in ChannelData(ActivePage), so ActivePage must
-    ''' already point at the page asked for.
+    ''' bytes and checksum. Data with a good checksum is stored in ChannelData(ActivePage), so
+    ''' ActivePage must already point at the page asked for.
     ''' </summary>
     Public Function RequestDataPage() As Boolean
         Dim Buffer As String
@@ -2017,9 +2055,9 @@ RESEND:
                     For i = 0 To COUNTERBUFFER - 1
                         Buffer = Buffer & Chr(data(i + 2))
                     Next i
-                    ChannelData(ActivePage) = Buffer
                     CheckSum = data(COUNTERBUFFER + 2)
                     If CheckSum = CalcBTChecksum(PageLength, data) Then
+                        ChannelData(ActivePage) = Buffer
                         Return (True)
                     Else
                         ECUData.Errors = "CRC ERROR"
@@ -2041,9 +2079,9 @@ RESEND:
                 SerialData = MSComm1.Input
                 StartByte = Asc(Mid(SerialData, 1, 1))
                 PageLength = Asc(Mid(SerialData, 2, 1))
-                ChannelData(ActivePage) = Mid(SerialData, 3, COUNTERBUFFER)
                 CheckSum = Asc(Mid(SerialData, COUNTERBUFFER + 3, 1))
                 If CheckSum = CalcChecksum(PageLength, SerialData) Then
+                    ChannelData(ActivePage) = Mid(SerialData, 3, COUNTERBUFFER)
                     Return (True)
                 Else
 
