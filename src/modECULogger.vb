@@ -237,7 +237,6 @@ Module modECULogger
             ReDim Annunciators(3)
             ReDim Sats(3)
 
-            ReDim LCUOut(7)
             ReDim PowerSave(5)
             ReDim AlarmCounters(15)
             ReDim Password(7)
@@ -254,6 +253,7 @@ Module modECULogger
             ReDim MathFunction(31)
             ReDim MathNumerics(31)
             ReDim MathConstants(63)
+            ReDim TagID(63)
 
             ReDim SplitDistance(1)
             ReDim SplitDatums(7)
@@ -261,6 +261,8 @@ Module modECULogger
             ReDim MRTelemetry(31)
             ReDim SplitDistances(7)
             ReDim Calibration(63)
+            ReDim ECUExp(31)
+            ReDim ECUExpType(31)
             ReDim ECUCal(63)
         End Sub
     End Structure
