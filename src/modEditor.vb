@@ -338,6 +338,7 @@ Module modEditor
         Dim FN As Short
         Dim I As Short
         ReadChannelNames = False
+        On Error GoTo BadExit
         ChnName = RTrim(SetupDirectory) & "\CHANNEL.DSC"
         FN = FreeFile()
         If FileExists(ChnName) Then
@@ -352,7 +353,7 @@ Module modEditor
             DefRecordCount = CShort((LOF(FN) - Len(Header)) / Len(Ch))
             ReDim ChannelDef(DefRecordCount)
             '-process template records
-            For I = 0 To 1023
+            For I = 0 To Math.Min(1023, DefRecordCount - 1)
                 FileGet(FN, ChannelDef(I))    '-get channel template data
                 Channel(I).Label = ChannelDef(I).Label
                 Channel(I).Units = ChannelDef(I).Units
@@ -373,6 +374,10 @@ Module modEditor
             .Add(">Processing channel descriptor file")
             frmMDIForm.lstMessages.TopIndex = .Count - 1
         End With
+        Exit Function
+BadExit:
+        FileClose(FN)
+        MsgBox("Error : " & Err.Description, vbExclamation, "Read Channels")
     End Function
 
     Public Sub DecalibrateConstant(ByVal fg As Short, ByVal MC As Short, ByVal cb As Short, ByVal cv As Single)
@@ -393,7 +398,7 @@ Module modEditor
 
         Address = FunctionGroup(fg).ConBlock(MC).Constant(cb).FileOffset    '-calc file location
 
-        mFile(FileID).FileData(Address) = cv Mod 256
+        mFile(FileID).FileData(Address) = CInt(cv) Mod 256
         mFile(FileID).FileData(Address + 1) = CInt((cv - mFile(FileID).FileData(Address)) / 256)
         FileLiveUpdate(Address, mFile(FileID).FileData(Address))
         FileLiveUpdate(CShort(Address + 1), mFile(FileID).FileData(Address + 1))
@@ -875,6 +880,8 @@ BadFileOpen:
                 CurDir(My.Application.Info.DirectoryPath)
                 Resume Next
         End Select
+        FileClose(FN)
+        mFile(FileID) = unchanged
         MsgBox("Error : " & Err.Description, vbExclamation, "File Open")
         Exit Function
     End Function
@@ -1629,7 +1636,7 @@ BadPassword:
                                 Next I
                             End If
                             If FunctionGroup(FGIndex).MapBlock(MBIndex).Graphic Then
-                                If DX <> CursorX Or X <> CursorY Then 'make sure there's a difference to avoid unnecessary redraws
+                                If X <> CursorX Then 'make sure there's a difference to avoid unnecessary redraws
                                     CursorX = X
                                     CursorY = 0
                                     DoSelectedMap()
