@@ -94,9 +94,7 @@ Module modExcelReports
         Dim csum As Double
         Dim ssq As Double
         Dim tsamples As Integer
-        ' t is Short while st and et are Integer, so a range past 32767 overflows and the handler
-        ' returns 0.
-        Dim t As Short
+        Dim t As Integer
 
         On Error GoTo ErrorHandler
 
@@ -473,6 +471,11 @@ OpenReportsError:
             If Alert.DontAsk = True Then ReportDoNotWarn = True
         End If
 
+        If Not ExcelLoaded And Not xl Is Nothing Then
+            xl.Quit()
+            xl = Nothing
+        End If
+
     End Sub
 
     Public Sub CloseExcelReports()
@@ -487,14 +490,16 @@ OpenReportsError:
             wb.Close(False)
             wb = Nothing
             xl.Quit()
+            xl = Nothing
             ' Lets the runtime release the COM wrappers dropped above.
             GC.Collect()
-            ' If any step above raises, the handler exits with the flag still True.
+            ' If any step above raises, the handler resumes at the next step, so the flag is still cleared.
             ExcelLoaded = False
         End If
         Exit Sub
 
 ErrorHandler:
+        Resume Next
 
     End Sub
 	
