@@ -877,7 +877,9 @@ ExtractDir_Err:
         Dim lngRetCode, lngRetCode1, lngRetCode2 As Integer
         Dim strBuf, strBuf1 As String
         hFile = lopen(FileName, READAPI)
+        If hFile = -1 Then GoTo ErrHandler
         lngReturn = GetFileTime(hFile, lpCreationTime, lpLastAccesTime, lpLastWriteTime)
+        If lngReturn = 0 Then lngReturn = lclose(hFile) : GoTo ErrHandler
         lngReturn = FileTimeToLocalFileTime(lpCreationTime, lpLocalFileTime)
         lngReturn = FileTimeToSystemTime(lpLocalFileTime, lpSystemTime)
         strBuf = New String(Chr(0), 255)
