@@ -110,6 +110,25 @@ Public Class CommsTests
         Assert.Equal(1234, Asc(Mid(ChannelData(2), 33, 1)) + 256 * Asc(Mid(ChannelData(2), 34, 1)))
     End Sub
 
+    <Fact>
+    Public Sub DiagnosticsListEachSensorErrorAndTheSkippedIgnitionCount()
+        Device.Space(Ecu.RAM)(Ecu.PAGES + 46) = &H60 ' page 0, byte 47: lambda input and fuel pressure errors
+        Device.Space(Ecu.RAM)(Ecu.PAGES + 3 * 64 + 12) = 5 ' page 3, byte 13: skipped ignition events
+        For Each page In {PageOne, PageTwo, PageThree, PageFour}
+            DataBytes(0) = page
+            K0R_BlockWriteData(1, TXDCONTROLADDRESS, 15)
+            ActivePage = Array.IndexOf({PageOne, PageTwo, PageThree, PageFour}, page)
+            Assert.True(RequestDataPage())
+        Next
+        Device.Space(Ecu.RAM)(Ecu.PAGES + 46) = 0
+        Device.Space(Ecu.RAM)(Ecu.PAGES + 3 * 64 + 12) = 0
+        LoadDiagnostics()
+        Dim rows = talneNor.My.MyProject.Forms.frmMDIForm.lvwDiagnostics.Items.Cast(Of Windows.Forms.ListViewItem)()
+        Assert.Contains(">Lambda Input Error", rows.Select(Function(r) r.Text))
+        Assert.Contains(">Fuel Pressure Sensor Error", rows.Select(Function(r) r.Text))
+        Assert.Equal("5", rows.Single(Function(r) r.Text = "Skipped ignition events").SubItems(2).Text)
+    End Sub
+
     ''' <summary>
     ''' Runs a job with the ECU connected, on a window thread of its own as the program's menu would, with
     ''' its own main window; answer sees each open window while the job waits on one.
