@@ -82,6 +82,29 @@ Public Class EditorTests
         Assert.Equal(50, CInt(mFile(0).FileData(156 + 32)))
     End Sub
 
+    <Fact>
+    Public Sub EscapeInTheBlockEditDialogLeavesTheGridRange()
+        LoadSample()
+        FGIndex = 0 : MBIndex = 0
+        Load3DMap()
+        Dim g = talneNor.My.MyProject.Forms.frmMDIForm.DGMaps
+        g.ClearSelection()
+        g.Item(1, 0).Selected = True
+        Dim before As Byte = mFile(0).FileData(156 + 1)
+        ' The fill value is typed, then Escape, which presses the dialog's cancel button.
+        Dim dialog = talneNor.My.MyProject.Forms.frmBlockEdit
+        Dim answer As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    If Not dialog.Visible Then Return
+                                    answer.Stop()
+                                    dialog.NumericUpDown.Value = 9
+                                    dialog.CancelButton.PerformClick()
+                                End Sub
+        answer.Start()
+        FillGridRange()
+        Assert.Equal(before, mFile(0).FileData(156 + 1))
+    End Sub
+
     ' The given columns of each row of a result list, joined by "|".
     Friend Shared Function Rows(ByVal list As Windows.Forms.ListView, ParamArray columns() As Integer) As String()
         Return list.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(r) String.Join("|", columns.Select(Function(c) r.SubItems(c).Text.TrimEnd()))).ToArray()

@@ -51,6 +51,35 @@ Public Class SetupTests
     End Sub
 
     <Fact>
+    Public Sub AlarmEditSaturatesALimitPastTheShortRange()
+        OpenSetup()
+        SetupData.ECUCal(2).EScale = 0.01 : SetupData.ECUCal(2).EOffset = 0
+        SelectedChannel = 2
+        Using edit As New frmAlarmEdit
+            edit.Show()
+            edit.ActiveControl = edit.txtUpper
+            edit.txtUpper.Text = "500"
+            edit.ActiveControl = edit.txtLower
+            edit.cmdOK.PerformClick()
+        End Using
+        ' 500 / 0.01 is 50000 raw counts, past a Short; it saturates at 255.
+        Assert.Equal(255, CInt(SetupData.Alarms(2).UpperLimit))
+    End Sub
+
+    <Fact>
+    Public Sub AlarmEnableHoldsTheSpeedTo295()
+        OpenSetup()
+        Using f As New frmAlarmOn
+            f.Show()
+            f.ActiveControl = f.txtSpeed
+            f.txtSpeed.Text = "1000"
+            f.ActiveControl = f.txtDelay
+            f.cmdOK.PerformClick()
+        End Using
+        Assert.Equal(295, CInt(SetupData.AlarmSpeed))
+    End Sub
+
+    <Fact>
     Public Sub ECUCalibrationScalesTheRawValueTheChannelListShows()
         OpenSetup()
         For i = 0 To 1280 : Monitor(i).Displayed = (i = THROTTLEID) : Next
