@@ -129,6 +129,23 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Public Sub CompareListsAFileInSlotTwoUnderItsOwnHeaderWhileSlotOneIsEmpty()
+        LoadSample()
+        mFile(1).FileLoaded = False
+        FileID = 2
+        Assert.True(LoadDataFile(MapDirectory & "\sample.tab"))
+        DecalibrateData(0, 0, 3, 2, 7.5)
+        FileID = 0
+        Using f As New frmCompare
+            f.Show()
+            Assert.Equal("Compare Result - 1 Locations Different", f.Text)
+            Assert.Equal("sample.tab", f.lvwMap.Columns(7).Text)
+            Assert.Equal({"Injection Map| 4.400| 7.500"}, Rows(f.lvwMap, 2, 5, 7))
+        End Using
+        mFile(2).FileLoaded = False
+    End Sub
+
+    <Fact>
     Public Sub SearchFindsTheCellsAndConstantsOfAValueOrARange()
         LoadSample()
         Using f As New frmSearch

@@ -103,6 +103,25 @@ Public Class SetupTests
     End Sub
 
     <Fact>
+    Public Sub ExpansionDigitalKeepsTheFallingTriggerItWasSavedWith()
+        OpenSetup()
+        Using dig As New frmDigital4
+            dig.Show()
+            dig.cboType2.SelectedIndex = 2 ' Speed
+            dig.cboTrig2.SelectedIndex = 1 ' Falling
+            dig.cmdSave.PerformClick()
+        End Using
+
+        SetupData.Digital(2) = New DigitalRecord
+        OpenSetupFile()
+        Assert.Equal(4 + 512, CInt(SetupData.Digital(2).Type))
+        Using dig As New frmDigital4
+            dig.Show()
+            Assert.Equal("Falling", dig.cboTrig2.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CalibratorGivesSlopeAndOffsetOverTenBitCounts()
         Using cal As New Calibrator
             cal.Show()
