@@ -101,6 +101,39 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
+    Public Sub ReplayOfRpmSampledFasterThanThrottleRunsToTheLastThrottleSample()
+        EditorTests.LoadSample()
+        FGIndex = 0 : MBIndex = 0
+        Load3DMap()
+        ' RPM at twice the throttle rate: throttle sample n reads RPM sample 2n.
+        Dim run = Path.Combine(TempFolder(), "RUN2.BIN")
+        Dim rpm = New Single() {500, 0, 1500, 0, 3000, 0, 4200, 0, 0}
+        Dim throttle = New Single() {5, 20, 35, 97, 0}
+        Dim fn = FreeFile()
+        File.Delete(run)
+        FileOpen(fn, run, OpenMode.Binary)
+        FilePut(fn, New ImportHeaderRecord With {.Channels = 2}, 1)
+        Seek(fn, 1024)
+        FilePut(fn, New DataHeaderRecord With {.Label = "RPM", .Frequency = 0.2, .Samples = 8})
+        FilePut(fn, rpm)
+        FilePut(fn, New DataHeaderRecord With {.Label = "Throttle", .Frequency = 0.1, .Samples = 4})
+        FilePut(fn, throttle)
+        FileClose(fn)
+        Dim main = talneNor.My.MyProject.Forms.frmMDIForm
+        main.ImportBinaryData(run)
+
+        ' Both replays end on throttle sample 3 (0.03 s at 0.1 sample per ms) with 4200 rpm.
+        main.RealTimeToolStripMenuItem.PerformClick()
+        Assert.Equal(7, main.DGMaps.CurrentCell.ColumnIndex)
+        Assert.Equal(10, main.DGMaps.CurrentCell.RowIndex)
+        Assert.Equal("Simulation Time : 00.03 sec", main.lblImport.Text)
+        main.lblImport.Text = ""
+        MapGraph.Load3DGraph()
+        main.mnuRealTime.PerformClick()
+        Assert.Equal("Simulation Time : 00.03 sec", main.lblImport.Text)
+    End Sub
+
+    <Fact>
     Public Sub SessionDataIsShownOneBasedAndWrittenToTheLoggerHeader()
         Dim device As New Ecu()
         Dim header = device.Space(Ecu.LOGGER)
