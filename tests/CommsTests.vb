@@ -108,6 +108,16 @@ Public Class CommsTests
         Device.SetWord(Ecu.RAM, ECUSERIAL, 1234)
         Assert.True(RequestDataPage())
         Assert.Equal(1234, Asc(Mid(ChannelData(2), 33, 1)) + 256 * Asc(Mid(ChannelData(2), 34, 1)))
+
+        ' A reply with a bad checksum leaves the page as it was.
+        Device.SetWord(Ecu.RAM, ECUSERIAL, 999)
+        Reply = Function(c, link)
+                    Dim frame = Device.Answer(c, "$"c, link)
+                    If c = PageRequest Then frame(frame.Length - 1) = frame(frame.Length - 1) Xor CByte(1)
+                    Return frame
+                End Function
+        Assert.False(RequestDataPage())
+        Assert.Equal(1234, Asc(Mid(ChannelData(2), 33, 1)) + 256 * Asc(Mid(ChannelData(2), 34, 1)))
     End Sub
 
     <Fact>

@@ -87,6 +87,7 @@ Public Class SetupTests
         ShowRawData = False
         For p = 0 To 3 : ChannelData(p) = New String(Chr(0), 64) : Next
         Mid(ChannelData(1), 4, 1) = Chr(100) ' live page 1, byte 4: THROTTLE
+        Mid(ChannelData(1), 46, 1) = Chr(100) ' live page 1, byte 46: channel 191, the last ECU channel
         CalibrateDisplayData()
         ShowChannelData()
         Assert.Equal(" 100.0", lvwComms.Items(0).SubItems(1).Text)
@@ -95,11 +96,14 @@ Public Class SetupTests
             cal.Show()
             cal.DGMaps.Item(1, THROTTLEID - 128).Value = "0.5"
             cal.DGMaps.Item(2, THROTTLEID - 128).Value = "-10"
+            cal.DGMaps.Item(1, 63).Value = "0.5"
+            cal.DGMaps.Item(2, 63).Value = "-10"
             cal.cmdOK.PerformClick()
         End Using
         CalibrateDisplayData()
         ShowChannelData()
         Assert.Equal(" 40.00", lvwComms.Items(0).SubItems(1).Text)
+        Assert.Equal(40.0, CDbl(Display.Channel(191).CalData))
     End Sub
 
     <Fact>

@@ -148,7 +148,7 @@ Public Class ToolsTests
         Using session As New frmSession
             session.Show()
             Assert.Equal({"005", "002", "014", "002"}, {session.txtSession.Text, session.txtOuting.Text, session.txtLaps.Text, session.txtPace.Text})
-            session.txtSession.Text = "7"
+            session.txtSession.Text = "300"
             session.txtOuting.Text = "3"
             session.txtLaps.Text = "20"
             session.txtPace.Text = "5"
@@ -156,7 +156,7 @@ Public Class ToolsTests
         End Using
 
         ' Stored zero-based; the laps less this session's 3 laps; the session's own count unchanged.
-        Assert.Equal(New Byte() {3, 0, 6, 0, 2, 0, 16, 0}, header.Skip(&H4A).Take(8).ToArray())
+        Assert.Equal(New Byte() {3, 0, 43, 1, 2, 0, 16, 0}, header.Skip(&H4A).Take(8).ToArray())
         Assert.Equal(New Byte() {5, 0}, header.Skip(&H7C).Take(2).ToArray())
     End Sub
 End Class
