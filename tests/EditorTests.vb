@@ -39,6 +39,10 @@ Public Class EditorTests
         Assert.Equal(255, CInt(mFile(0).FileData(174)))
         DecalibrateData(0, 0, 3, 2, -4)
         Assert.Equal(0, CInt(mFile(0).FileData(174)))
+        ' A constant keeps its rounded raw value in two bytes: Stage 1 Fuel 25.59 / 0.1 rounds to 256.
+        DecalibrateConstant(12, 1, 0, 25.59)
+        Assert.Equal(0, CInt(mFile(0).FileData(1054)))
+        Assert.Equal(1, CInt(mFile(0).FileData(1055)))
         ' Temperature axes follow the system units: metric reads deg C, imperial deg F.
         Dim celsius As Single = CalibrateXAxis(0, 1, 1)
         SystemUnits = 0
@@ -165,6 +169,24 @@ Public Class EditorTests
             Assert.Equal({"110|Sensor Calibration|Water Temperature", "104|Sensor Calibration|Air Temperature", "120|Nitrous|Stage 2 Fuel"}, Rows(f.lvwSearch, 0, 1, 2))
             Assert.Equal("Search Result - 3 Matches Found", f.ToolStripStatusLabel1.Text)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AMapTooLongToLoadLeavesTheOpenMapAsItWas()
+        LoadSample()
+        DecalibrateData(0, 0, 3, 2, 7.5)
+        Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "talneNor-editor-tests")).FullName
+        File.WriteAllBytes(Path.Combine(folder, "long.tab"), New Byte(16384) {})
+        ' The error message is answered as a user would.
+        Dim answer As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler answer.Tick, Sub()
+                                    Dim box = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).FirstOrDefault(Function(f) f.Visible AndAlso f.Text = "File Open")
+                                    If box IsNot Nothing Then box.Close()
+                                End Sub
+        answer.Start()
+        Assert.False(LoadDataFile(folder & "\long.tab"))
+        answer.Stop()
+        Assert.Equal(75, CInt(mFile(0).FileData(174)))
     End Sub
 
     <Fact>
