@@ -39,6 +39,10 @@ Public Class EditorTests
         Assert.Equal(255, CInt(mFile(0).FileData(174)))
         DecalibrateData(0, 0, 3, 2, -4)
         Assert.Equal(0, CInt(mFile(0).FileData(174)))
+        ' A constant keeps its rounded raw value in two bytes: Stage 1 Fuel 25.59 / 0.1 rounds to 256.
+        DecalibrateConstant(12, 1, 0, 25.59)
+        Assert.Equal(0, CInt(mFile(0).FileData(1054)))
+        Assert.Equal(1, CInt(mFile(0).FileData(1055)))
         ' Temperature axes follow the system units: metric reads deg C, imperial deg F.
         Dim celsius As Single = CalibrateXAxis(0, 1, 1)
         SystemUnits = 0
@@ -82,6 +86,29 @@ Public Class EditorTests
         Assert.Equal(50, CInt(mFile(0).FileData(156 + 32)))
     End Sub
 
+    <Fact>
+    Public Sub EscapeInTheBlockEditDialogLeavesTheGridRange()
+        LoadSample()
+        FGIndex = 0 : MBIndex = 0
+        Load3DMap()
+        Dim g = talneNor.My.MyProject.Forms.frmMDIForm.DGMaps
+        g.ClearSelection()
+        g.Item(1, 0).Selected = True
+        Dim before As Byte = mFile(0).FileData(156 + 1)
+        ' The fill value is typed, then Escape, which presses the dialog's cancel button.
+        Dim dialog = talneNor.My.MyProject.Forms.frmBlockEdit
+        Dim answer As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    If Not dialog.Visible Then Return
+                                    answer.Stop()
+                                    dialog.NumericUpDown.Value = 9
+                                    dialog.CancelButton.PerformClick()
+                                End Sub
+        answer.Start()
+        FillGridRange()
+        Assert.Equal(before, mFile(0).FileData(156 + 1))
+    End Sub
+
     ' The given columns of each row of a result list, joined by "|".
     Friend Shared Function Rows(ByVal list As Windows.Forms.ListView, ParamArray columns() As Integer) As String()
         Return list.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(r) String.Join("|", columns.Select(Function(c) r.SubItems(c).Text.TrimEnd()))).ToArray()
@@ -106,6 +133,23 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Public Sub CompareListsAFileInSlotTwoUnderItsOwnHeaderWhileSlotOneIsEmpty()
+        LoadSample()
+        mFile(1).FileLoaded = False
+        FileID = 2
+        Assert.True(LoadDataFile(MapDirectory & "\sample.tab"))
+        DecalibrateData(0, 0, 3, 2, 7.5)
+        FileID = 0
+        Using f As New frmCompare
+            f.Show()
+            Assert.Equal("Compare Result - 1 Locations Different", f.Text)
+            Assert.Equal("sample.tab", f.lvwMap.Columns(7).Text)
+            Assert.Equal({"Injection Map| 4.400| 7.500"}, Rows(f.lvwMap, 2, 5, 7))
+        End Using
+        mFile(2).FileLoaded = False
+    End Sub
+
+    <Fact>
     Public Sub SearchFindsTheCellsAndConstantsOfAValueOrARange()
         LoadSample()
         Using f As New frmSearch
@@ -125,6 +169,24 @@ Public Class EditorTests
             Assert.Equal({"110|Sensor Calibration|Water Temperature", "104|Sensor Calibration|Air Temperature", "120|Nitrous|Stage 2 Fuel"}, Rows(f.lvwSearch, 0, 1, 2))
             Assert.Equal("Search Result - 3 Matches Found", f.ToolStripStatusLabel1.Text)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AMapTooLongToLoadLeavesTheOpenMapAsItWas()
+        LoadSample()
+        DecalibrateData(0, 0, 3, 2, 7.5)
+        Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "talneNor-editor-tests")).FullName
+        File.WriteAllBytes(Path.Combine(folder, "long.tab"), New Byte(16384) {})
+        ' The error message is answered as a user would.
+        Dim answer As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler answer.Tick, Sub()
+                                    Dim box = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).FirstOrDefault(Function(f) f.Visible AndAlso f.Text = "File Open")
+                                    If box IsNot Nothing Then box.Close()
+                                End Sub
+        answer.Start()
+        Assert.False(LoadDataFile(folder & "\long.tab"))
+        answer.Stop()
+        Assert.Equal(75, CInt(mFile(0).FileData(174)))
     End Sub
 
     <Fact>

@@ -51,6 +51,35 @@ Public Class SetupTests
     End Sub
 
     <Fact>
+    Public Sub AlarmEditSaturatesALimitPastTheShortRange()
+        OpenSetup()
+        SetupData.ECUCal(2).EScale = 0.01 : SetupData.ECUCal(2).EOffset = 0
+        SelectedChannel = 2
+        Using edit As New frmAlarmEdit
+            edit.Show()
+            edit.ActiveControl = edit.txtUpper
+            edit.txtUpper.Text = "500"
+            edit.ActiveControl = edit.txtLower
+            edit.cmdOK.PerformClick()
+        End Using
+        ' 500 / 0.01 is 50000 raw counts, past a Short; it saturates at 255.
+        Assert.Equal(255, CInt(SetupData.Alarms(2).UpperLimit))
+    End Sub
+
+    <Fact>
+    Public Sub AlarmEnableHoldsTheSpeedTo295()
+        OpenSetup()
+        Using f As New frmAlarmOn
+            f.Show()
+            f.ActiveControl = f.txtSpeed
+            f.txtSpeed.Text = "1000"
+            f.ActiveControl = f.txtDelay
+            f.cmdOK.PerformClick()
+        End Using
+        Assert.Equal(295, CInt(SetupData.AlarmSpeed))
+    End Sub
+
+    <Fact>
     Public Sub ECUCalibrationScalesTheRawValueTheChannelListShows()
         OpenSetup()
         For i = 0 To 1280 : Monitor(i).Displayed = (i = THROTTLEID) : Next
@@ -58,6 +87,7 @@ Public Class SetupTests
         ShowRawData = False
         For p = 0 To 3 : ChannelData(p) = New String(Chr(0), 64) : Next
         Mid(ChannelData(1), 4, 1) = Chr(100) ' live page 1, byte 4: THROTTLE
+        Mid(ChannelData(1), 46, 1) = Chr(100) ' live page 1, byte 46: channel 191, the last ECU channel
         CalibrateDisplayData()
         ShowChannelData()
         Assert.Equal(" 100.0", lvwComms.Items(0).SubItems(1).Text)
@@ -66,11 +96,33 @@ Public Class SetupTests
             cal.Show()
             cal.DGMaps.Item(1, THROTTLEID - 128).Value = "0.5"
             cal.DGMaps.Item(2, THROTTLEID - 128).Value = "-10"
+            cal.DGMaps.Item(1, 63).Value = "0.5"
+            cal.DGMaps.Item(2, 63).Value = "-10"
             cal.cmdOK.PerformClick()
         End Using
         CalibrateDisplayData()
         ShowChannelData()
         Assert.Equal(" 40.00", lvwComms.Items(0).SubItems(1).Text)
+        Assert.Equal(40.0, CDbl(Display.Channel(191).CalData))
+    End Sub
+
+    <Fact>
+    Public Sub ExpansionDigitalKeepsTheFallingTriggerItWasSavedWith()
+        OpenSetup()
+        Using dig As New frmDigital4
+            dig.Show()
+            dig.cboType2.SelectedIndex = 2 ' Speed
+            dig.cboTrig2.SelectedIndex = 1 ' Falling
+            dig.cmdSave.PerformClick()
+        End Using
+
+        SetupData.Digital(2) = New DigitalRecord
+        OpenSetupFile()
+        Assert.Equal(4 + 512, CInt(SetupData.Digital(2).Type))
+        Using dig As New frmDigital4
+            dig.Show()
+            Assert.Equal("Falling", dig.cboTrig2.Text)
+        End Using
     End Sub
 
     <Fact>
