@@ -178,7 +178,7 @@ Friend Class frmEquates
 
     Sub SaveChannelEquates()
 
-        On Error GoTo L0
+        On Error GoTo SaveError
         SaveFailed = False
 
         Dim k As Short
@@ -222,7 +222,7 @@ Friend Class frmEquates
 
         Exit Sub
 
-L0:
+SaveError:
         SaveFailed = True
 
     End Sub
@@ -240,7 +240,7 @@ L0:
 
         Temp2 = ""
 
-        On Error GoTo Goexit10
+        On Error GoTo LoadExit
 
         ' load them
         FileNum = FreeFile()
@@ -301,7 +301,7 @@ L0:
 
         FileClose(FileNum)
 
-Goexit10:
+LoadExit:
 
     End Sub
 

@@ -472,10 +472,10 @@ Partial Friend Class frmMDIForm
         Dim mb, dc As Short
         Dim answer As Integer
 
-        ' Any run-time error jumps to asdf, for example an offset plus index beyond the Short
+        ' Any run-time error jumps to PasteError, for example an offset plus index beyond the Short
         ' range of 32767, or a map or constant index missing from the source group. Bytes already
         ' copied stay, and the user is told the paste did not complete.
-        On Error GoTo asdf
+        On Error GoTo PasteError
 
         If tmpFGIndex <> CopyFGIndex Then
             answer = MsgBox("WARNING !" & Chr(13) & "Source and Destination Function Group do not match, OK to Continue ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Paste Group")
@@ -512,7 +512,7 @@ Partial Friend Class frmMDIForm
         DoSelectedMap()
         mFile(FileID).FileChanged = True
         Exit Sub
-asdf:
+PasteError:
         MsgBox("Paste Group did not complete: " & Err.Description, MsgBoxStyle.Exclamation, "Paste Group")
         If mb > 0 Or dc > 0 Or i > 0 Then
             mFile(FileID).FileChanged = True
@@ -528,9 +528,9 @@ asdf:
         Dim answer As Integer
         Dim sourcedata, destdata As Short
 
-        ' Errors, including a Short overflow of offset plus index, end the paste at fgf with a
+        ' Errors, including a Short overflow of offset plus index, end the paste at PasteError with a
         ' message. Bytes already copied stay.
-        On Error GoTo fgf
+        On Error GoTo PasteError
 
         ' Copy all map data
         answer = MsgBox("OK to Overwrite (" & RTrim(FunctionGroup(tmpFGIndex).MapBlock(tmpMBIndex).Name) & ") Map Data ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Paste Map")
@@ -551,7 +551,7 @@ asdf:
         mFile(FileID).FileChanged = True
 
         Exit Sub
-fgf:
+PasteError:
         MsgBox("Paste Map did not complete: " & Err.Description, MsgBoxStyle.Exclamation, "Paste Map")
         If i > 0 Then
             mFile(FileID).FileChanged = True
@@ -567,11 +567,11 @@ fgf:
         Dim answer As Integer
         Dim sourcedata, destdata As Short
 
-        On Error GoTo fgf
+        On Error GoTo PasteExit
 
         ' Copy all constant data
         answer = MsgBox("OK to Overwrite (" & RTrim(FunctionGroup(tmpFGIndex).ConBlock(tmpMCIndex).Name) & ") Constant Data ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Paste Map")
-        If answer = vbNo Then GoTo fgf
+        If answer = vbNo Then GoTo PasteExit
 
         sourcedata = FunctionGroup(CopyFGIndex).ConBlock(CopyMCIndex).Constant(0).FileOffset
         destdata = FunctionGroup(tmpFGIndex).ConBlock(tmpMCIndex).Constant(0).FileOffset
@@ -582,7 +582,7 @@ fgf:
 
         ' Unlike the map and group pastes, the view is not redrawn here.
         mFile(FileID).FileChanged = True
-fgf:
+PasteExit:
         If Err.Number <> 0 Then MsgBox("Paste Constant did not complete: " & Err.Description, MsgBoxStyle.Exclamation, "Paste Map")
 
     End Sub
