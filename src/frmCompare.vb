@@ -199,7 +199,7 @@ ErrorHandler:
 		End Select
 	End Sub
 	
-	Private Sub frmCompare_LD(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+	Private Sub frmCompare_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		Dim Text As String
 		Text = modGlobals.ExtractName(modEditor.mFile(0).DataFileName)
         ' File columns go in from index 5, after the five fixed columns, so each lines up with

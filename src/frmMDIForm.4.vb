@@ -505,9 +505,9 @@ Done:
                 End If
                 ' The menu position is built from the splitter distance and the grid's offset,
                 ' plus the mouse position within the grid.
-                Dim onG1 As Integer = splitMain.SplitterDistance + DGMaps.Location.X + e.Location.X, _
-                onG2 As Integer = splitMain.Location.Y + DGMaps.Location.Y + e.Location.Y
-                BlockEdit.Show(onG1, onG2)
+                Dim menuX As Integer = splitMain.SplitterDistance + DGMaps.Location.X + e.Location.X, _
+                menuY As Integer = splitMain.Location.Y + DGMaps.Location.Y + e.Location.Y
+                BlockEdit.Show(menuX, menuY)
             Else
                 DGMaps.ClearSelection()
             End If

@@ -831,7 +831,7 @@ READERROR:
         Dim Pages As Integer
         Dim ReadAddress As Integer
         Dim Extended As Integer
-        Dim ProadoOff As Short
+        Dim SizeHighByte As Short
         Dim AddressCounter As Integer
         Dim DataByte As Byte
         Dim PageCounter As Short
@@ -899,11 +899,11 @@ READERROR:
         DataBytes(4) = 0
         DataBytes(5) = 4
         If BlockReadData() = True Then
-            ProadoOff = Asc(Mid(PageData, 4, 1))
+            SizeHighByte = Asc(Mid(PageData, 4, 1))
             ' Page bytes 3 and 4 (1-based) give the memory size in MB; for example, 4 gives
             ' 4194304 bytes. A value of 2048 or more overflows the Integer product and goes to
             ' ERRORTRAP.
-            Pages = ProadoOff * CONFIGBUFFER + Asc(Mid(PageData, 3, 1))
+            Pages = SizeHighByte * CONFIGBUFFER + Asc(Mid(PageData, 3, 1))
             Extended = Asc(Mid(PageData, 6, 1))
             Extended = Extended * CONFIGBUFFER + Asc(Mid(PageData, 5, 1))
             MemorySize = Pages * 1024 * 1024
@@ -1383,7 +1383,7 @@ CancelHit:
         Dim AddressCounter As Integer
         Dim ByteCounter As Integer
         Dim Temp01 As Integer
-        Dim Page01 As Integer
+        Dim ByteIndex As Integer
         Dim temp02 As Long
         Dim Temp03 As Short
         Dim Temp04 As Integer
@@ -1412,9 +1412,9 @@ CancelHit:
                 ' The last 16 bytes of the window are never taken from the file; the checksum
                 ' fills the last two of them.
                 If (Address >= Temp01 And Address < Temp05 - 16) Then
-                    For Page01 = 0 To Temp03 - 1
-                        TempByte = CShort(Val("&H" & Mid(TempStr, 10 + Page01 * 2, 2) & "&"))
-                        FileByte(Address + Page01 - Temp01) = TempByte
+                    For ByteIndex = 0 To Temp03 - 1
+                        TempByte = CShort(Val("&H" & Mid(TempStr, 10 + ByteIndex * 2, 2) & "&"))
+                        FileByte(Address + ByteIndex - Temp01) = TempByte
                     Next
                 End If
             End If
@@ -1423,10 +1423,10 @@ CancelHit:
         temp02 = 0
         ' Sums 16-bit little-endian words over bytes 0 to 24573, leaving out the two checksum
         ' bytes. For example, bytes 34h and 12h add 0x1234 = 4660.
-        For Page01 = 0 To BytesInFile - 3 Step 2
-            Temp04 = FileByte(Page01 + 1)
-            temp02 = temp02 + Temp04 * 256 + FileByte(Page01)
-        Next Page01
+        For ByteIndex = 0 To BytesInFile - 3 Step 2
+            Temp04 = FileByte(ByteIndex + 1)
+            temp02 = temp02 + Temp04 * 256 + FileByte(ByteIndex)
+        Next ByteIndex
         ' The sum is kept mod 65536 and stored low byte first in the last two bytes, which are
         ' code addresses 32766 and 32767.
         temp02 = temp02 Mod CODEFILESIZE
@@ -1511,7 +1511,7 @@ CancelHit:
         Dim AddressCounter As Integer
         Dim ByteCounter As Integer
         Dim Temp01 As Integer
-        Dim Page01 As Integer
+        Dim ByteIndex As Integer
         Dim temp02 As Long
         Dim Temp03 As Short
         Dim Temp04 As Integer
@@ -1533,19 +1533,19 @@ CancelHit:
             Address = Convert.ToInt32(Mid(TempStr, 4, 4), 16)
             If Temp03 <> 0 Then
                 If (Address >= Temp01 And Address < Temp05 - 16) Then
-                    For Page01 = 0 To Temp03 - 1
-                        TempByte = CShort(Val("&H" & Mid(TempStr, 10 + Page01 * 2, 2) & "&"))
-                        FileByte(Address + Page01 - Temp01) = TempByte
+                    For ByteIndex = 0 To Temp03 - 1
+                        TempByte = CShort(Val("&H" & Mid(TempStr, 10 + ByteIndex * 2, 2) & "&"))
+                        FileByte(Address + ByteIndex - Temp01) = TempByte
                     Next
                 End If
             End If
         Loop
         FileClose(SourceFile)
         temp02 = 0
-        For Page01 = 0 To BytesInFile - 3 Step 2
-            Temp04 = FileByte(Page01 + 1)
-            temp02 = temp02 + Temp04 * 256 + FileByte(Page01)
-        Next Page01
+        For ByteIndex = 0 To BytesInFile - 3 Step 2
+            Temp04 = FileByte(ByteIndex + 1)
+            temp02 = temp02 + Temp04 * 256 + FileByte(ByteIndex)
+        Next ByteIndex
         temp02 = temp02 Mod CODEFILESIZE
         FileByte(BytesInFile - 1) = Int(temp02 / 256)
         FileByte(BytesInFile - 2) = temp02 Mod 256
@@ -1615,7 +1615,7 @@ BADFILE:
         Dim AddressCounter As Integer
         Dim ByteCounter As Integer
         Dim Temp01 As Integer
-        Dim Page01 As Integer
+        Dim ByteIndex As Integer
         Dim temp02 As Long
         Dim Temp03 As Short
         Dim Temp04 As Integer
@@ -1639,19 +1639,19 @@ BADFILE:
             Length = Length + 1
             If Temp03 <> 0 Then
                 If (Address >= Temp01 And Address < Temp05 - 16) Then
-                    For Page01 = 0 To Temp03 - 1
-                        TempByte = CShort(Val("&H" & Mid(TempStr, 10 + Page01 * 2, 2) & "&"))
-                        FileByte(Address + Page01 - Temp01) = TempByte
+                    For ByteIndex = 0 To Temp03 - 1
+                        TempByte = CShort(Val("&H" & Mid(TempStr, 10 + ByteIndex * 2, 2) & "&"))
+                        FileByte(Address + ByteIndex - Temp01) = TempByte
                     Next
                 End If
             End If
         Loop
         FileClose(SourceFile)
         temp02 = 0
-        For Page01 = 0 To BytesInFile - 3 Step 2
-            Temp04 = FileByte(Page01 + 1)
-            temp02 = temp02 + Temp04 * 256 + FileByte(Page01)
-        Next Page01
+        For ByteIndex = 0 To BytesInFile - 3 Step 2
+            Temp04 = FileByte(ByteIndex + 1)
+            temp02 = temp02 + Temp04 * 256 + FileByte(ByteIndex)
+        Next ByteIndex
         temp02 = temp02 Mod CODEFILESIZE
         FileByte(BytesInFile - 1) = Int(temp02 / 256)
         FileByte(BytesInFile - 2) = temp02 Mod 256
