@@ -28,7 +28,7 @@ Module Constants_bas
 
         ' The block is shown if it is not secured, the file password was verified, or the security
         ' level is above zero.
-        If Not FunctionGroup(FGIndex).ConBlock(MCIndex).Security_Renamed Or mFile(FileID).VerifiedPassword Or SecurityLevel > 0 Then
+        If Not FunctionGroup(FGIndex).ConBlock(MCIndex).Security Or mFile(FileID).VerifiedPassword Or SecurityLevel > 0 Then
             ' Add a group box to hold the main constants buttons
             myGroup.Visible = True
             ' One shared group box is reused, so the previous block's controls are removed first.

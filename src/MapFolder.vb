@@ -120,7 +120,7 @@ Module MapFolder
                                     ' tag.
                                     .Tag = frmMDIForm.tvwMaps.Nodes(0).Nodes(0).Nodes(g).Tag & ":" & Format(x, "00") & "C"
                                     .ContextMenuStrip = frmMDIForm.EditConstants
-                                    If FunctionGroup(f).ConBlock(x).Security_Renamed = False Or mFile(FileID).VerifiedPassword = True Or SecurityLevel > 0 Then
+                                    If FunctionGroup(f).ConBlock(x).Security = False Or mFile(FileID).VerifiedPassword = True Or SecurityLevel > 0 Then
                                         .ForeColor = System.Drawing.Color.Black
                                     Else
                                         .ForeColor = System.Drawing.Color.LightGray
@@ -461,7 +461,7 @@ ErrorHandler:
                     FGIndex = Val(Mid(NodeTag, 4, 2))
                     MBIndex = -1
                     MCIndex = Val(Mid(NodeTag, 7, 2))
-                    If FunctionGroup(FGIndex).ConBlock(MCIndex).Security_Renamed = False Or mFile(FileID).VerifiedPassword = True Or SecurityLevel > 0 Then
+                    If FunctionGroup(FGIndex).ConBlock(MCIndex).Security = False Or mFile(FileID).VerifiedPassword = True Or SecurityLevel > 0 Then
                         If Not ConstantAlreadyLoaded() Then
                             If .tabMaps.TabPages.Item(.tabMaps.TabCount - 1).Text <> "" Then
                                 .tabMaps.TabPages.Add(.tabMaps.TabCount)
@@ -604,7 +604,7 @@ ErrorHandler:
                 MCIndex = c
                 NewNodTag = NodeTag & ":" & Format(c, "00") & "C"
                 ' Check for public access
-                If FunctionGroup(FGIndex).ConBlock(MCIndex).Security_Renamed = False Or mFile(FileID).VerifiedPassword = True Or SecurityLevel > 0 Then
+                If FunctionGroup(FGIndex).ConBlock(MCIndex).Security = False Or mFile(FileID).VerifiedPassword = True Or SecurityLevel > 0 Then
                     If Not ConstantAlreadyLoaded() Then
                         If .tabMaps.TabPages.Item(.tabMaps.TabCount - 1).Text <> "" Then
                             .tabMaps.TabPages.Add(.tabMaps.TabCount)
@@ -699,7 +699,7 @@ ErrorHandler:
                         End If
                     Next c
                     For c = 0 To FunctionGroup(i).NumberCons - 1
-                        If FunctionGroup(i).ConBlock(c).Active = True AndAlso (FunctionGroup(i).ConBlock(c).Security_Renamed = False Or mFile(FileID).VerifiedPassword = True Or SecurityLevel > 0) Then
+                        If FunctionGroup(i).ConBlock(c).Active = True AndAlso (FunctionGroup(i).ConBlock(c).Security = False Or mFile(FileID).VerifiedPassword = True Or SecurityLevel > 0) Then
                             NewNodeTag = "00:" & Format(i, "00") & ":" & Format(c, "00") & "C"
                             If .tabMaps.TabPages.Item(.tabMaps.TabCount - 1).Text <> "" Then
                                 .tabMaps.TabPages.Add(.tabMaps.TabCount)

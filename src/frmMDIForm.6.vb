@@ -731,7 +731,7 @@ EndPrintErr:
         fgIndex = Val(Mid(NodeTag, 4, 2))
         mbIndex = Val(Mid(NodeTag, 7, 2))
 
-        If FunctionGroup(fgIndex).ConBlock(mbIndex).Security_Renamed = True Then
+        If FunctionGroup(fgIndex).ConBlock(mbIndex).Security = True Then
             mnuConstantSecurity.Checked = True
         Else
             mnuConstantSecurity.Checked = False
@@ -780,11 +780,11 @@ EndPrintErr:
 
         If mnuConstantSecurity.Checked = True Then
 
-            FunctionGroup(fgIndex).ConBlock(cbIndex).Security_Renamed = False
+            FunctionGroup(fgIndex).ConBlock(cbIndex).Security = False
             mnuConstantSecurity.Checked = False
         Else
 
-            FunctionGroup(fgIndex).ConBlock(cbIndex).Security_Renamed = True
+            FunctionGroup(fgIndex).ConBlock(cbIndex).Security = True
             mnuConstantSecurity.Checked = True
         End If
 
@@ -817,7 +817,7 @@ EndPrintErr:
             Next j
             For j = 0 To FunctionGroup(i).NumberCons - 1
 
-                mFile(FileID).FileData(n) = FunctionGroup(i).ConBlock(j).Security_Renamed
+                mFile(FileID).FileData(n) = FunctionGroup(i).ConBlock(j).Security
                 If f = i And c = j Then Call FileLiveUpdate(n, mFile(FileID).FileData(n))
                 n = n + 1
 
@@ -920,7 +920,7 @@ bye:
         ' The calculator opens if constant 0 of function group 12 is unprotected, or if the user
         ' has a verified password or a nonzero security level. This assumes at least 13 function
         ' groups exist.
-        If FunctionGroup(12).ConBlock(0).Security_Renamed = False Or mFile(FileID).VerifiedPassword = True Or SecurityLevel > 0 Then
+        If FunctionGroup(12).ConBlock(0).Security = False Or mFile(FileID).VerifiedPassword = True Or SecurityLevel > 0 Then
 
             frmInformation.ShowDialog()
 

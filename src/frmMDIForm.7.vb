@@ -335,7 +335,7 @@ RestoreError:
             SaveSecurityBytes(FGIdx, MBIdx, -1)
         Next
         For CBIdx = 0 To FunctionGroup(FGIdx).NumberCons - 1
-            FunctionGroup(FGIdx).ConBlock(CBIdx).Security_Renamed = True
+            FunctionGroup(FGIdx).ConBlock(CBIdx).Security = True
             SaveSecurityBytes(FGIdx, -1, CBIdx)
         Next
     End Sub

@@ -174,7 +174,7 @@ Module modEditor
 
     Public Structure ConBlockRecord
         <VBFixedString(35)> Public Name As String
-        Public Security_Renamed As Boolean
+        Public Security As Boolean
         Public Dimensions As Short
         'Dimensions of this constant block
         Public Constant() As ConstantRecord
@@ -1268,7 +1268,7 @@ BadExit:
             For k = 0 To FunctionGroup(I).NumberCons - 1
                 FileGet(FileNumber, Con)
                 FunctionGroup(I).ConBlock(k).Name = Con.Name
-                FunctionGroup(I).ConBlock(k).Security_Renamed = mFile(FileID).UserSecurity(CurrentFileData)
+                FunctionGroup(I).ConBlock(k).Security = mFile(FileID).UserSecurity(CurrentFileData)
                 FunctionGroup(I).ConBlock(k).Dimensions = Con.Dimensions
                 FunctionGroup(I).ConBlock(k).Hidden = Con.Hidden
                 ReDim FunctionGroup(I).ConBlock(k).Constant(FunctionGroup(I).ConBlock(k).Dimensions)
