@@ -861,7 +861,7 @@ READERROR:
         FileClose(SetupFile)
         DataBytes(0) = Nothing
         ' High byte 3 gives address 768, which is ALARMBUFFER.
-        DataBytes(1) = Int(3)
+        DataBytes(1) = 3
         DataBytes(2) = 255
         DataBytes(3) = 3
         DataBytes(4) = 0
@@ -893,7 +893,7 @@ READERROR:
         frmDownload.Refresh()
 
         DataBytes(0) = Nothing
-        DataBytes(1) = Int(0)
+        DataBytes(1) = 0
         DataBytes(2) = 255
         DataBytes(3) = 3
         DataBytes(4) = 0
@@ -2434,7 +2434,7 @@ BadResponse:
                 Temp04 = Temp04 & PageData
                 ' For the listed types the high byte ends at 128 + 16 × 4 = 192, which still fits
                 ' the Byte.
-                DataBytes(1) = DataBytes(1) + CShort(4)
+                DataBytes(1) = DataBytes(1) + 4
             Else
                 MsgBox("Error reading ECU memory", MsgBoxStyle.Exclamation, "Read Error")
                 GoTo EXITNOW

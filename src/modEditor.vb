@@ -607,7 +607,7 @@ JustExit:
         '---Set the byte in the buffer
         ScaleID = FunctionGroup(fg).MapBlock(mb).DataScaleID
         cv = (cv - ScaleIDBlocks(ScaleID).Offset) / ScaleIDBlocks(ScaleID).ScaleVal
-        If cv > 255 Then cv = CSng(255)
+        If cv > 255 Then cv = 255
         If cv < 0 Then cv = 0
         mFile(FileID).FileData(address) = cv
 
@@ -646,7 +646,7 @@ JustExit:
         '---Set the byte in the buffer
         ScaleID = FunctionGroup(fg).MapBlock(mb).XScaleID
         cv = (cv - ScaleIDBlocks(ScaleID).Offset) / ScaleIDBlocks(ScaleID).ScaleVal
-        If cv > 255 Then cv = CSng(255)
+        If cv > 255 Then cv = 255
         If cv < 0 Then cv = 0
         mFile(FileID).FileData(address) = cv
         FileLiveUpdate(address, mFile(FileID).FileData(address))
@@ -680,7 +680,7 @@ JustExit:
         '---Set the Y byte in the buffer
         ScaleID = FunctionGroup(fg).MapBlock(mb).YScaleID
         cv = (cv - ScaleIDBlocks(ScaleID).Offset) / ScaleIDBlocks(ScaleID).ScaleVal
-        If cv > 255 Then cv = CSng(255)
+        If cv > 255 Then cv = 255
         If cv < 0 Then cv = 0
         mFile(FileID).FileData(address) = cv
         FileLiveUpdate(address, mFile(FileID).FileData(address))
