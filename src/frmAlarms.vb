@@ -78,12 +78,12 @@ Friend Class frmAlarms
                 Case Else
                     li.ImageIndex = 0
             End Select
-            ' Channel numbers from LoadAlarmIDs start at 128, so chan - 128 indexes ECUCal from 0.
-            ' Example: raw 235 with EScale 0.5 and EOffset -40 displays as 77.5.
-            Dim tmpStr As String = FormatDecimal(SetupData.Alarms(i).UpperLimit * SetupData.ECUCal(chan - 128).EScale + SetupData.ECUCal(chan - 128).EOffset)
+            ' Channel numbers from LoadAlarmIDs start at 128, so chan - STARTECUCHANNELS indexes ECUCal
+            ' from 0. Example: raw 235 with EScale 0.5 and EOffset -40 displays as 77.5.
+            Dim tmpStr As String = FormatDecimal(SetupData.Alarms(i).UpperLimit * SetupData.ECUCal(chan - STARTECUCHANNELS).EScale + SetupData.ECUCal(chan - STARTECUCHANNELS).EOffset)
             li.SubItems.Add(tmpStr)
 
-            tmpStr = FormatDecimal(SetupData.Alarms(i).LowerLimit * SetupData.ECUCal(chan - 128).EScale + SetupData.ECUCal(chan - 128).EOffset)
+            tmpStr = FormatDecimal(SetupData.Alarms(i).LowerLimit * SetupData.ECUCal(chan - STARTECUCHANNELS).EScale + SetupData.ECUCal(chan - STARTECUCHANNELS).EOffset)
             li.SubItems.Add(tmpStr)
 
             ' Bit &H40 of Config is shown as RPM enable and bit &H80 as the alarm state; Defaults

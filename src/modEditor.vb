@@ -1049,24 +1049,24 @@ BadFileOpen:
 
         'set unit strings as well
         For L = 136 To 140
-            SetupData.ECUCal(L - 128).EScale = ScaleIDBlocks(6).ScaleVal
-            SetupData.ECUCal(L - 128).EOffset = ScaleIDBlocks(6).Offset
+            SetupData.ECUCal(L - STARTECUCHANNELS).EScale = ScaleIDBlocks(6).ScaleVal
+            SetupData.ECUCal(L - STARTECUCHANNELS).EOffset = ScaleIDBlocks(6).Offset
             Channel(L).Units = ScaleIDBlocks(6).Units
         Next L
 
-        SetupData.ECUCal(ManifoldChannel - 128).EScale = ScaleIDBlocks(3).ScaleVal
-        SetupData.ECUCal(ManifoldChannel - 128).EOffset = ScaleIDBlocks(3).Offset
+        SetupData.ECUCal(ManifoldChannel - STARTECUCHANNELS).EScale = ScaleIDBlocks(3).ScaleVal
+        SetupData.ECUCal(ManifoldChannel - STARTECUCHANNELS).EOffset = ScaleIDBlocks(3).Offset
         Channel(ManifoldChannel).Units = ScaleIDBlocks(3).Units
 
         For L = 133 To 134
-            SetupData.ECUCal(L - 128).EScale = ScaleIDBlocks(14).ScaleVal
-            SetupData.ECUCal(L - 128).EOffset = ScaleIDBlocks(14).Offset
+            SetupData.ECUCal(L - STARTECUCHANNELS).EScale = ScaleIDBlocks(14).ScaleVal
+            SetupData.ECUCal(L - STARTECUCHANNELS).EOffset = ScaleIDBlocks(14).Offset
             Channel(L).Units = ScaleIDBlocks(14).Units
         Next L
 
         For L = 141 To 142
-            SetupData.ECUCal(L - 128).EScale = ScaleIDBlocks(22).ScaleVal
-            SetupData.ECUCal(L - 128).EOffset = ScaleIDBlocks(22).Offset
+            SetupData.ECUCal(L - STARTECUCHANNELS).EScale = ScaleIDBlocks(22).ScaleVal
+            SetupData.ECUCal(L - STARTECUCHANNELS).EOffset = ScaleIDBlocks(22).Offset
             Channel(L).Units = ScaleIDBlocks(22).Units
         Next L
 
