@@ -1,4 +1,0 @@
-Partial Class frmMDIForm
-    Inherits System.Windows.Forms.Form
-
-End Class
