@@ -174,7 +174,7 @@ Module modEditor
 
     Public Structure ConBlockRecord
         <VBFixedString(35)> Public Name As String
-        Public Security_Renamed As Boolean
+        Public Security As Boolean
         Public Dimensions As Short
         'Dimensions of this constant block
         Public Constant() As ConstantRecord
@@ -607,7 +607,7 @@ JustExit:
         '---Set the byte in the buffer
         ScaleID = FunctionGroup(fg).MapBlock(mb).DataScaleID
         cv = (cv - ScaleIDBlocks(ScaleID).Offset) / ScaleIDBlocks(ScaleID).ScaleVal
-        If cv > 255 Then cv = CSng(255)
+        If cv > 255 Then cv = 255
         If cv < 0 Then cv = 0
         mFile(FileID).FileData(address) = cv
 
@@ -646,7 +646,7 @@ JustExit:
         '---Set the byte in the buffer
         ScaleID = FunctionGroup(fg).MapBlock(mb).XScaleID
         cv = (cv - ScaleIDBlocks(ScaleID).Offset) / ScaleIDBlocks(ScaleID).ScaleVal
-        If cv > 255 Then cv = CSng(255)
+        If cv > 255 Then cv = 255
         If cv < 0 Then cv = 0
         mFile(FileID).FileData(address) = cv
         FileLiveUpdate(address, mFile(FileID).FileData(address))
@@ -680,7 +680,7 @@ JustExit:
         '---Set the Y byte in the buffer
         ScaleID = FunctionGroup(fg).MapBlock(mb).YScaleID
         cv = (cv - ScaleIDBlocks(ScaleID).Offset) / ScaleIDBlocks(ScaleID).ScaleVal
-        If cv > 255 Then cv = CSng(255)
+        If cv > 255 Then cv = 255
         If cv < 0 Then cv = 0
         mFile(FileID).FileData(address) = cv
         FileLiveUpdate(address, mFile(FileID).FileData(address))
@@ -1049,24 +1049,24 @@ BadFileOpen:
 
         'set unit strings as well
         For L = 136 To 140
-            SetupData.ECUCal(L - 128).EScale = ScaleIDBlocks(6).ScaleVal
-            SetupData.ECUCal(L - 128).EOffset = ScaleIDBlocks(6).Offset
+            SetupData.ECUCal(L - STARTECUCHANNELS).EScale = ScaleIDBlocks(6).ScaleVal
+            SetupData.ECUCal(L - STARTECUCHANNELS).EOffset = ScaleIDBlocks(6).Offset
             Channel(L).Units = ScaleIDBlocks(6).Units
         Next L
 
-        SetupData.ECUCal(ManifoldChannel - 128).EScale = ScaleIDBlocks(3).ScaleVal
-        SetupData.ECUCal(ManifoldChannel - 128).EOffset = ScaleIDBlocks(3).Offset
+        SetupData.ECUCal(ManifoldChannel - STARTECUCHANNELS).EScale = ScaleIDBlocks(3).ScaleVal
+        SetupData.ECUCal(ManifoldChannel - STARTECUCHANNELS).EOffset = ScaleIDBlocks(3).Offset
         Channel(ManifoldChannel).Units = ScaleIDBlocks(3).Units
 
         For L = 133 To 134
-            SetupData.ECUCal(L - 128).EScale = ScaleIDBlocks(14).ScaleVal
-            SetupData.ECUCal(L - 128).EOffset = ScaleIDBlocks(14).Offset
+            SetupData.ECUCal(L - STARTECUCHANNELS).EScale = ScaleIDBlocks(14).ScaleVal
+            SetupData.ECUCal(L - STARTECUCHANNELS).EOffset = ScaleIDBlocks(14).Offset
             Channel(L).Units = ScaleIDBlocks(14).Units
         Next L
 
         For L = 141 To 142
-            SetupData.ECUCal(L - 128).EScale = ScaleIDBlocks(22).ScaleVal
-            SetupData.ECUCal(L - 128).EOffset = ScaleIDBlocks(22).Offset
+            SetupData.ECUCal(L - STARTECUCHANNELS).EScale = ScaleIDBlocks(22).ScaleVal
+            SetupData.ECUCal(L - STARTECUCHANNELS).EOffset = ScaleIDBlocks(22).Offset
             Channel(L).Units = ScaleIDBlocks(22).Units
         Next L
 
@@ -1268,7 +1268,7 @@ BadExit:
             For k = 0 To FunctionGroup(I).NumberCons - 1
                 FileGet(FileNumber, Con)
                 FunctionGroup(I).ConBlock(k).Name = Con.Name
-                FunctionGroup(I).ConBlock(k).Security_Renamed = mFile(FileID).UserSecurity(CurrentFileData)
+                FunctionGroup(I).ConBlock(k).Security = mFile(FileID).UserSecurity(CurrentFileData)
                 FunctionGroup(I).ConBlock(k).Dimensions = Con.Dimensions
                 FunctionGroup(I).ConBlock(k).Hidden = Con.Hidden
                 ReDim FunctionGroup(I).ConBlock(k).Constant(FunctionGroup(I).ConBlock(k).Dimensions)
