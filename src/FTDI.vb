@@ -3,7 +3,11 @@
 Partial Friend Class FTDI
     Inherits System.Windows.Forms.Form
 
-    Private Sub FTDI_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+    ''' <summary>
+    ''' The LatencyTimer of the first FTDI adapter that is not set to 8, else of the last one found;
+    ''' Nothing when no adapter has the setting.
+    ''' </summary>
+    Public Shared Function ReadLatencyTimer() As Object
         Dim Latency As Object = Nothing
         Dim FtdiKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Enum\FTDIBUS")
         If FtdiKey IsNot Nothing Then
@@ -14,6 +18,11 @@ Partial Friend Class FTDI
             Next
             FtdiKey.Close()
         End If
+        Return Latency
+    End Function
+
+    Private Sub FTDI_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        Dim Latency As Object = ReadLatencyTimer()
         If Latency Is Nothing Then
             lblLatency.Text = "No latency timer setting was found for the USB serial adapter on this computer."
         ElseIf Latency <> 8 Then

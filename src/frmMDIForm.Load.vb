@@ -45,18 +45,7 @@ Private Sub frmMDIForm_Load(ByVal sender As System.Object, ByVal e As System.Eve
             End
         End If
        
-        Dim sKey As String
-        Dim oFtdiKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Enum\FTDIBUS")
-        sTemp = Nothing
-        If oFtdiKey IsNot Nothing Then
-            For Each sKey In oFtdiKey.GetSubKeyNames()
-                If sKey.StartsWith("VID_0403+PID_6001+") Then
-                    sTemp = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Enum\FTDIBUS\" & sKey & "\0000\Device Parameters", "LatencyTimer", Nothing)
-                    If sTemp IsNot Nothing AndAlso sTemp <> 8 Then Exit For
-                End If
-            Next
-            oFtdiKey.Close()
-        End If
+        sTemp = FTDI.ReadLatencyTimer()
         
         ' Only a LatencyTimer value that is present and not 8 raises the alert; a missing key
         ' skips it.
