@@ -186,7 +186,7 @@ errHandler:
         If IsConnected Then
             frmDownload.Label1.Text = "Checking for Updates ..."
             frmDownload.Refresh()
-            My.Computer.Network.DownloadFile("http://updates.example/downloads/PTW9.exe", zipfilename, "", "", False, 5000, True)
+            My.Computer.Network.DownloadFile("https://updates.example/downloads/PTW9.exe", zipfilename, "", "", False, 5000, True)
             frmDownload.Label1.Text = "Downloading files ..."
             frmDownload.Refresh()
             Success = ShellExecute(0, "open", zipfilename, 0, 0, 0)

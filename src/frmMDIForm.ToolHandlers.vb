@@ -167,7 +167,7 @@ Partial Friend Class frmMDIForm
 
         Dim GraphicImage As Graphics = Graphics.FromImage(memoryImage)
 
-        GraphicImage.CopyFromScreen(splitMain.SplitterDistance, splitMain.Location.Y + ToolStrip1.Height, 0, 0, New System.Drawing.Size(canvasWidth, canvasHeight))
+        GraphicImage.CopyFromScreen(SplitControls.Panel1.PointToScreen(Point.Empty), Point.Empty, New System.Drawing.Size(canvasWidth, canvasHeight))
 
         PrintDocument1.Print()
 
@@ -273,7 +273,8 @@ Partial Friend Class frmMDIForm
             text = text & item.ToString & vbLf
         Next
 
-        Clipboard.SetText(text, TextDataFormat.Text)
+        ' SetText refuses an empty string, so an empty list leaves the clipboard as it was.
+        If text <> "" Then Clipboard.SetText(text, TextDataFormat.Text)
 
     End Sub
     Private Sub mnuGraphSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGraphSave.Click
@@ -285,7 +286,7 @@ Partial Friend Class frmMDIForm
 
         Dim GraphicImage As Graphics = Graphics.FromImage(memoryImage)
 
-        GraphicImage.CopyFromScreen(splitMain.SplitterDistance, splitMain.Location.Y + ToolStrip1.Height + tabMaps.Height, 0, 0, New System.Drawing.Size(canvasWidth, canvasHeight))
+        GraphicImage.CopyFromScreen(picMap.PointToScreen(Point.Empty), Point.Empty, New System.Drawing.Size(canvasWidth, canvasHeight))
 
         ' The image is named after the selected tab's text and written to a fixed folder. The
         ' folder must exist, and the tab text must be a valid file name, or Save throws; there is
@@ -954,7 +955,7 @@ errHandler:
 
         Dim OK_to_Run As Boolean = False
 
-        Dim download_site As String = "http://download.teamviewer.com/download/TeamViewer_Setup_en-jip.exe"
+        Dim download_site As String = "https://download.teamviewer.com/download/TeamViewer_Setup_en-jip.exe"
 
         Dim exe_path1 As String = "C:\Program Files (x86)\TeamViewer\teamviewer.exe"
 

@@ -66,8 +66,7 @@ Public Class frmSystemTest
             Case 9 'Tab
             Case 13 'Enter
 
-            ' This closes without sending "-". The command that restores engine control is sent in
-            ' cmdCancel_Click.
+            ' The command that restores engine control is sent when the form closes.
             Case 27 'Escape
                 'Exit Form
                 Me.Close()
@@ -78,10 +77,12 @@ Public Class frmSystemTest
     End Sub
 
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
-        'Send a "-" to enable control and terminate system test
-        SendControlChr("-")
-        ' The form closes whatever SendControlChr returns.
         Me.Close()
+    End Sub
+
+    Private Sub frmSystemTest_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        'Send a "-" to enable control and terminate system test, however the form is closed
+        SendControlChr("-")
     End Sub
 
     Private Sub CB1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CB1.CheckedChanged, CB2.CheckedChanged, CB3.CheckedChanged, CB4.CheckedChanged, CB5.CheckedChanged, LO1.CheckedChanged
@@ -97,6 +98,9 @@ Public Class frmSystemTest
         'Shift Output 4
         If CB4.Checked Then Data = Data + &H80
 
+        'Water Injection shares PORT_09
+        If WO1.Checked Then Data = Data + &H2
+
         ' The bits are distinct, so the sums act as OR, e.g. Shift Outputs 1 and 3 give &H10 +
         ' &H40 = &H50. The byte is rebuilt from every box, so any change resends all of them.
         DataBytes(0) = Data
@@ -105,8 +109,10 @@ Public Class frmSystemTest
         Data = &H0
         'Trans brake
         If LO1.Checked Then Data = Data + &H1
+        'Auxiliary 1 and 2 share PORT_13
+        If SO1.Checked Then Data = Data + &H4
+        If SO2.Checked Then Data = Data + &H8
         DataBytes(0) = Data
-        ' PORT_13 is shared with Auxiliary 1 and 2 (&H4, &H8), which this write sends as zero.
         K0R_BlockWriteData(1, PORT_13, 15)
 
     End Sub
@@ -119,6 +125,8 @@ Public Class frmSystemTest
         If CO1.Checked Then Data = Data + &H10
         'Converter 2
         If CO2.Checked Then Data = Data + &H20
+        'Chute Release shares PORT_03
+        If SO3.Checked Then Data = Data + &H40
 
         DataBytes(0) = Data
         K0R_BlockWriteData(1, PORT_03, 15)
@@ -149,11 +157,14 @@ Public Class frmSystemTest
         Data = &H0
         'Water Injection
         If WO1.Checked Then Data = Data + &H2
+        'Shift Outputs 1 to 4 share PORT_09
+        If CB1.Checked Then Data = Data + &H10
+        If CB2.Checked Then Data = Data + &H20
+        If CB3.Checked Then Data = Data + &H40
+        If CB4.Checked Then Data = Data + &H80
 
         'Output to Port
         DataBytes(0) = Data
-        ' The byte sent holds only the water injection bit. Shift outputs 1 to 4 share PORT_09 and
-        ' go out as zero here, just as the shifter handler sends this bit as zero.
         K0R_BlockWriteData(1, PORT_09, 15)
 
     End Sub
@@ -166,6 +177,9 @@ Public Class frmSystemTest
         If PO1.Checked Then Data = Data + &H4
         'Purge Valve 2
         If PO2.Checked Then Data = Data + &H8
+        'Fuel Pump and Lambda Heater share PORT_06
+        If SO4.Checked Then Data = Data + &H1
+        If SO5.Checked Then Data = Data + &H2
 
         DataBytes(0) = Data
         K0R_BlockWriteData(1, PORT_06, 15)
@@ -284,6 +298,8 @@ Public Class frmSystemTest
         If SO1.Checked Then Data = Data + &H4
         'Auxiliary 2
         If SO2.Checked Then Data = Data + &H8
+        'Trans brake shares PORT_13
+        If LO1.Checked Then Data = Data + &H1
 
         DataBytes(0) = Data
         K0R_BlockWriteData(1, PORT_13, 15)
@@ -291,9 +307,11 @@ Public Class frmSystemTest
         Data = &H0
         'Chute Release
         If SO3.Checked Then Data = Data + &H40
+        'Converters 1 and 2 share PORT_03
+        If CO1.Checked Then Data = Data + &H10
+        If CO2.Checked Then Data = Data + &H20
 
         DataBytes(0) = Data
-        ' PORT_03 also carries the converter bits (&H10, &H20), which this write sends as zero.
         K0R_BlockWriteData(1, PORT_03, 15)
 
         Data = &H0
@@ -301,29 +319,36 @@ Public Class frmSystemTest
         If SO4.Checked Then Data = Data + &H1
         'Lambda Heater
         If SO5.Checked Then Data = Data + &H2
+        'Purge Valves 1 and 2 share PORT_06
+        If PO1.Checked Then Data = Data + &H4
+        If PO2.Checked Then Data = Data + &H8
 
         DataBytes(0) = Data
-        ' PORT_06 is shared with the purge valves (&H4, &H8). Each handler sends the other's bits
-        ' as zero.
         K0R_BlockWriteData(1, PORT_06, 15)
 
     End Sub
 
     Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer2.Tick
         'Pulse Ignitions outputs
+        Dim Data As Byte
+
+        'Converters 1 and 2 and Chute Release share PORT_03, so each write keeps them
+        If CO1.Checked Then Data = Data + &H10
+        If CO2.Checked Then Data = Data + &H20
+        If SO3.Checked Then Data = Data + &H40
+
         If G01.Checked Then
-            DataBytes(0) = &H0
-            ' Writing zero to PORT_03 also clears the converter (&H10, &H20) and chute (&H40)
-            ' bits. This repeats every 120 ms while checked.
+            DataBytes(0) = Data
+            ' This repeats every 120 ms while checked.
             K0R_BlockWriteData(1, PORT_03, 15)
         End If
-        ' Sending 0, &H4, 0 pulses bit &H4 high and leaves PORT_03 at zero after each tick.
+        ' Sending the held bits, then with &H4, then without pulses bit &H4 high after each tick.
         If GO9.Checked Then
-            DataBytes(0) = &H0
+            DataBytes(0) = Data
             K0R_BlockWriteData(1, PORT_03, 15)
-            DataBytes(0) = &H4
+            DataBytes(0) = Data + &H4
             K0R_BlockWriteData(1, PORT_03, 15)
-            DataBytes(0) = &H0
+            DataBytes(0) = Data
             K0R_BlockWriteData(1, PORT_03, 15)
         End If
 

@@ -86,8 +86,8 @@ Module modExcelReports
     Private ReportDoNotWarn As Boolean
 
     ''' <summary>
-    ''' Sample standard deviation over n = et - st samples, sqrt((sum of squares - sum^2 / n) / (n -
-    ''' 1)).
+    ''' Sample standard deviation of the imported channel ch's samples st to et - 1 (n = et - st),
+    ''' sqrt((sum of squares - sum^2 / n) / (n - 1)).
     ''' </summary>
     Public Function GetStdDeviation(st As Integer, et As Integer, ID As Short, lap As Short, ch As Short) As Single
         'calculates the standard deviation of channel between consecutive trigger values - start time (s) and end (et)
@@ -103,8 +103,8 @@ Module modExcelReports
         ssq = 0
 
         For t = st To et - 1
-            csum = csum + GetStdDeviation
-            ssq = ssq + GetStdDeviation ^ 2
+            csum = csum + ImportChannelData(ch).Data(t)
+            ssq = ssq + ImportChannelData(ch).Data(t) ^ 2
         Next t
 
         ' Worked example: values 2, 4, 6 give sum 12, squares 56, n 3; (56 - 48) / 2 = 4, so the

@@ -217,4 +217,23 @@ Public Class CommsTests
         Assert.Equal(folder & "\sample.tab", mFile(0).DataFileName)
         Assert.Equal(75, CInt(mFile(0).FileData(174)))
     End Sub
+
+    <Fact>
+    Public Sub MemoryListIsCopiedAndAnEmptyListLeavesTheClipboard()
+        Dim main = talneNor.My.MyProject.Forms.frmMDIForm
+        Device.Space(Ecu.RAM)(&HF000) = 65
+        MonitorReadBlock = 15
+        MonitorReadAddress = &HF000
+        DisplayMemory()
+        main.mnuCopyList.PerformClick()
+        Assert.StartsWith("Address" & vbTab, Windows.Forms.Clipboard.GetText())
+        Assert.Contains("F000H" & vbTab & "065" & vbTab, Windows.Forms.Clipboard.GetText())
+
+        ' A read past the end of the RAM window fails and leaves the list empty.
+        MonitorReadAddress = &HFFF0
+        DisplayMemory()
+        Assert.Equal(0, main.lstData.Items.Count)
+        main.mnuCopyList.PerformClick()
+        Assert.Contains("F000H", Windows.Forms.Clipboard.GetText())
+    End Sub
 End Class

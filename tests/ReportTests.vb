@@ -87,4 +87,11 @@ Public Class ReportTests
         Assert.Equal(10512, CInt(SetupData.TimeSlip.Elapsed))
         Assert.Equal("Lane two", RTrim(SetupData.TimeSlip.Comments))
     End Sub
+
+    <Fact>
+    Public Sub StandardDeviationIsTakenOverTheChannelSamples()
+        ReDim ImportChannelData(1)
+        ImportChannelData(1).Data = New Single() {9, 2, 4, 6, 9}
+        Assert.Equal(2.0F, GetStdDeviation(1, 4, 0, 0, 1))
+    End Sub
 End Class

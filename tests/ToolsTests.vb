@@ -159,4 +159,56 @@ Public Class ToolsTests
         Assert.Equal(New Byte() {3, 0, 43, 1, 2, 0, 16, 0}, header.Skip(&H4A).Take(8).ToArray())
         Assert.Equal(New Byte() {5, 0}, header.Skip(&H7C).Take(2).ToArray())
     End Sub
+
+    <Fact>
+    Public Sub SystemTestKeepsTheOutputsThatShareAPortAndGivesEngineControlBackWhenClosed()
+        Dim device As New Ecu()
+        Dim ram = device.Space(Ecu.RAM)
+        FlashTests.Link(device, 14)
+        ClientConnected = False
+        MSComm1 = New MSCommLib.MSComm
+        MSComm1.CommPort = 14
+        MSComm1.PortOpen = True
+
+        Using test As New frmSystemTest
+            test.Show()
+            Assert.Equal(New Byte() {&HAA, &H55, &HFF, &HA0}, ram.Skip(&HF7A2).Take(4).ToArray())
+            ' Each box writes its whole port: Shift Output 1 and Water Injection share 0xFF09,
+            ' Trans brake and Auxiliary 1 0xFF0D, Converter 1 and Chute Release 0xFF03, Purge Valve 1
+            ' and Fuel Pump 0xFF06.
+            test.CB1.Checked = True
+            test.WO1.Checked = True
+            Assert.Equal(&H12, CInt(ram(&HFF09)))
+            test.CB2.Checked = True
+            Assert.Equal(&H32, CInt(ram(&HFF09)))
+            test.LO1.Checked = True
+            test.SO1.Checked = True
+            Assert.Equal(&H5, CInt(ram(&HFF0D)))
+            test.CB1.Checked = False
+            Assert.Equal(&H5, CInt(ram(&HFF0D)))
+            test.CO1.Checked = True
+            test.SO3.Checked = True
+            Assert.Equal(&H50, CInt(ram(&HFF03)))
+            test.CO2.Checked = True
+            Assert.Equal(&H70, CInt(ram(&HFF03)))
+            test.PO1.Checked = True
+            test.SO4.Checked = True
+            Assert.Equal(&H5, CInt(ram(&HFF06)))
+            test.PO2.Checked = True
+            Assert.Equal(&HD, CInt(ram(&HFF06)))
+
+            ' The ignition timer's writes to 0xFF03 keep the converters and the chute.
+            test.G01.Checked = True
+            test.GO9.Checked = True
+            Dim until = DateTime.Now.AddMilliseconds(500)
+            Do While DateTime.Now < until
+                Windows.Forms.Application.DoEvents()
+            Loop
+            Assert.Equal(&H70, CInt(ram(&HFF03)))
+
+            ' Closing the window, not only Close, sends "-", which clears the code bytes.
+            test.Close()
+        End Using
+        Assert.Equal(New Byte() {0, 0, 0, 0}, ram.Skip(&HF7A2).Take(4).ToArray())
+    End Sub
 End Class
