@@ -206,7 +206,7 @@ Public Class ToolsTests
             Loop
             Assert.Equal(&H70, CInt(ram(&HFF03)))
 
-            ' Closing the window, not only Close, sends "-", which clears the code bytes.
+            ' Closing the form other than by its Close button also sends "-", which clears the code bytes.
             test.Close()
         End Using
         Assert.Equal(New Byte() {0, 0, 0, 0}, ram.Skip(&HF7A2).Take(4).ToArray())
